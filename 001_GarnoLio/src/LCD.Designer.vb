@@ -1,0 +1,28 @@
+Partial Class LCD
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows.Forms Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows.Forms Form Designer
+    'It can be modified using the Windows.Forms Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        '
+        'GarnoLio
+        '
+        Me.Name = "GarnoLio"
+        Me.Size = New System.Drawing.Size(312, 160)
+    End Sub
+
+End Class
