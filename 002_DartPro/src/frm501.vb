@@ -17,7 +17,6 @@ Partial Public Class frm501
     ''' These Integer, Double and Boolean fields start at zero or False, and the String fields at
     ''' Nothing, so anything that reads them before assigning sees those defaults.
     ''' </summary>
-    Protected i As Integer
     Protected inta As Integer
     Protected intb As Integer
     Protected intCancelValue As Integer
@@ -39,7 +38,6 @@ Partial Public Class frm501
     Private lvFinishesSorter As FinishesColumnSorter
     Private lvDataBaseSorter As ListViewColumnSorter
     Protected ID As String
-    Public blAutoSave As Boolean
     Private lvMonthlyAverageSorter As MonthlyAverageSorter
     ''' <summary>
     ''' A delegate held in a field keeps its target object alive for as long as this form references
