@@ -254,7 +254,10 @@ Public Class LCD
         gx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
 
         ' Set Font
-        Dim fntf As System.Drawing.FontFamily = fntc.Families(intLook)
+        ' Mono's libgdiplus lists a private collection's families in no fixed order and draws no
+        ' glyphs from them, so the installed family of the same name is taken, in name order (the
+        ' embedded fonts' names sort as Mode's members).
+        Dim fntf As System.Drawing.FontFamily = New System.Drawing.FontFamily(fntc.Families.OrderBy(Function(f) f.Name).ElementAt(intLook).Name)
         Dim fnt As Font = New System.Drawing.Font(fntf, sFontSize, FontStyle.Regular, GraphicsUnit.Point)
 
         ' First draw BackDigits
