@@ -208,7 +208,7 @@ Partial Public Class frm301
     Public Sub SetScoreboard()
         ' When keys are missing, the defaults are the Futuristic look, a DarkGreen background, and
         ' font colour 44, 66, 100.
-        lblScore.Look = ini.ReadInteger("DartPro General Settings", "Look", GarnoLio.LCD.Mode.Futuristic)
+        lblScore.Look = ini.ReadInteger("DartPro General Settings", "Look", GarnoLio.LCD.Mode.Classic)
         lblScore.BackGroundFill = ini.ReadInteger("DartPro General Settings", "BGColor", GarnoLio.LCD.LCDBackColor.DarkGreen)
         lblScore.CustomColor = ini.ReadBoolean("DartPro General Settings", "LCDCustomColor", False)
         lblScore.FontRed = ini.ReadInteger("DartPro General Settings", "LCDRed", 44)

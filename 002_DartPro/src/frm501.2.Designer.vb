@@ -218,14 +218,14 @@ Partial Public Class frm501
         '
         'lblScore
         '
-        Me.lblScore.BackGroundFill = GarnoLio.LCD.LCDBackColor.Black
+        Me.lblScore.BackGroundFill = GarnoLio.LCD.LCDBackColor.DarkGrey
         Me.lblScore.CustomColor = False
         Me.lblScore.Digits = 3
         Me.lblScore.FontBlue = 100
         Me.lblScore.FontGreen = 66
         Me.lblScore.FontRed = 44
         Me.lblScore.Location = New System.Drawing.Point(226, 19)
-        Me.lblScore.Look = GarnoLio.LCD.Mode.DBuffer
+        Me.lblScore.Look = GarnoLio.LCD.Mode.LCD
         Me.lblScore.Name = "lblScore"
         Me.lblScore.Size = New System.Drawing.Size(213, 116)
         Me.lblScore.TabIndex = 91

@@ -439,7 +439,7 @@ Partial Public Class frmCricketL
     ''' <summary>
     ''' lstItems holds the full unfiltered set. The view is rebuilt from it on every keystroke.
     ''' </summary>
-    Private Sub txtFilter_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtFilter_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFilter.TextChanged
         Dim intColumn As Integer, intOrder As Integer
 
         lvDatabase.BeginUpdate()
@@ -475,7 +475,7 @@ Partial Public Class frmCricketL
         lvDatabase.EndUpdate()
 
     End Sub
-    Private Sub txtFilter_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFilter_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFilter.MouseLeave
         If txtFilter.Text.Length = 0 Then
             txtFilter.BorderStyle = BorderStyle.None
         Else

@@ -1477,14 +1477,14 @@ Partial Public Class frmCricketL
         'txtTotalPoints1
         '
         Me.txtTotalPoints1.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.txtTotalPoints1.BackGroundFill = GarnoLio.LCD.LCDBackColor.Green_Neon
+        Me.txtTotalPoints1.BackGroundFill = GarnoLio.LCD.LCDBackColor.LightGreen
         Me.txtTotalPoints1.CustomColor = False
         Me.txtTotalPoints1.Digits = 3
         Me.txtTotalPoints1.FontBlue = 100
         Me.txtTotalPoints1.FontGreen = 66
         Me.txtTotalPoints1.FontRed = 44
         Me.txtTotalPoints1.Location = New System.Drawing.Point(82, 38)
-        Me.txtTotalPoints1.Look = GarnoLio.LCD.Mode.MatrixDark
+        Me.txtTotalPoints1.Look = GarnoLio.LCD.Mode.LCD
         Me.txtTotalPoints1.Name = "txtTotalPoints1"
         Me.txtTotalPoints1.Size = New System.Drawing.Size(132, 78)
         Me.txtTotalPoints1.TabIndex = 91
@@ -1521,14 +1521,14 @@ Partial Public Class frmCricketL
         'txtTotalPoints2
         '
         Me.txtTotalPoints2.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.txtTotalPoints2.BackGroundFill = GarnoLio.LCD.LCDBackColor.Green_Neon
+        Me.txtTotalPoints2.BackGroundFill = GarnoLio.LCD.LCDBackColor.LightGreen
         Me.txtTotalPoints2.CustomColor = False
         Me.txtTotalPoints2.Digits = 3
         Me.txtTotalPoints2.FontBlue = 100
         Me.txtTotalPoints2.FontGreen = 66
         Me.txtTotalPoints2.FontRed = 44
         Me.txtTotalPoints2.Location = New System.Drawing.Point(567, 38)
-        Me.txtTotalPoints2.Look = GarnoLio.LCD.Mode.MatrixDark
+        Me.txtTotalPoints2.Look = GarnoLio.LCD.Mode.LCD
         Me.txtTotalPoints2.Name = "txtTotalPoints2"
         Me.txtTotalPoints2.Size = New System.Drawing.Size(132, 78)
         Me.txtTotalPoints2.TabIndex = 91

@@ -264,14 +264,14 @@ Partial Public Class frmDoubles
         'txtPercentage
         '
         Me.txtPercentage.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.txtPercentage.BackGroundFill = GarnoLio.LCD.LCDBackColor.Green
+        Me.txtPercentage.BackGroundFill = GarnoLio.LCD.LCDBackColor.LightGreen
         Me.txtPercentage.CustomColor = False
         Me.txtPercentage.Digits = 5
         Me.txtPercentage.FontBlue = 100
         Me.txtPercentage.FontGreen = 66
         Me.txtPercentage.FontRed = 44
         Me.txtPercentage.Location = New System.Drawing.Point(482, 2)
-        Me.txtPercentage.Look = GarnoLio.LCD.Mode.Blue
+        Me.txtPercentage.Look = GarnoLio.LCD.Mode.Classic
         Me.txtPercentage.Name = "txtPercentage"
         Me.txtPercentage.Size = New System.Drawing.Size(281, 90)
         Me.txtPercentage.TabIndex = 91

@@ -72,8 +72,8 @@ Partial Public Class frmDoubles
     End Sub
 
     Public Sub SetScoreboard()
-        txtPercentage.Look = ini.ReadInteger("DartPro General Settings", "Look", GarnoLio.LCD.Mode.RoundCorners)
-        txtPercentage.BackGroundFill = ini.ReadInteger("DartPro General Settings", "BGColor", GarnoLio.LCD.LCDBackColor.LightCase)
+        txtPercentage.Look = ini.ReadInteger("DartPro General Settings", "Look", GarnoLio.LCD.Mode.Classic)
+        txtPercentage.BackGroundFill = ini.ReadInteger("DartPro General Settings", "BGColor", GarnoLio.LCD.LCDBackColor.Blue)
         txtPercentage.CustomColor = ini.ReadBoolean("DartPro General Settings", "LCDCustomColor", False)
         ' The default font colour 44, 66, 100 matches the background used for the bull column in
         ' the games list.

@@ -168,7 +168,7 @@ Partial Public Class frmDoubles
                     Next myDataRow
 
                     Dim MyDateComparer As New DateComparer(0)
-                    MyDateComparer.OrderOfSort() = SortOrder.Ascending
+                    MyDateComparer.OrderOfSort = SortOrder.Ascending
                     ' Sorting ascending puts the earliest month in the first chart position, so
                     ' bars run oldest to newest whatever order the table rows are in.
                     Array.Sort(DateArray, MyDateComparer)
@@ -221,7 +221,7 @@ Partial Public Class frmDoubles
                     Next myDataRow
 
                     Dim MyDateComparer As New DateComparer(0)
-                    MyDateComparer.OrderOfSort() = SortOrder.Ascending
+                    MyDateComparer.OrderOfSort = SortOrder.Ascending
                     Array.Sort(DateArray, MyDateComparer)
 
                     For intRecord As Integer = 0 To DateArray.GetUpperBound(0)
@@ -330,7 +330,7 @@ Partial Public Class frmDoubles
                     Next myDataRow
 
                     Dim MyDateComparer As New DateComparer(0)
-                    MyDateComparer.OrderOfSort() = SortOrder.Ascending
+                    MyDateComparer.OrderOfSort = SortOrder.Ascending
                     ' Sorting ascending places the earliest game first, independent of the row
                     ' order in tblDoubles.
                     Array.Sort(DateArray, MyDateComparer)
@@ -387,7 +387,7 @@ Partial Public Class frmDoubles
                     Next myDataRow
 
                     Dim MyDateComparer As New DateComparer(0)
-                    MyDateComparer.OrderOfSort() = SortOrder.Ascending
+                    MyDateComparer.OrderOfSort = SortOrder.Ascending
                     Array.Sort(DateArray, MyDateComparer)
 
                     For intRecord As Integer = 0 To DateArray.GetUpperBound(0)

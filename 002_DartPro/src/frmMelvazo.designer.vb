@@ -448,14 +448,14 @@ Partial Class frmMelvazo
         '
         'txtTotalScored
         '
-        Me.txtTotalScored.BackGroundFill = GarnoLio.LCD.LCDBackColor.customColor
+        Me.txtTotalScored.BackGroundFill = GarnoLio.LCD.LCDBackColor.Blue
         Me.txtTotalScored.CustomColor = False
         Me.txtTotalScored.Digits = 4
         Me.txtTotalScored.FontBlue = 100
         Me.txtTotalScored.FontGreen = 66
         Me.txtTotalScored.FontRed = 44
         Me.txtTotalScored.Location = New System.Drawing.Point(387, 40)
-        Me.txtTotalScored.Look = GarnoLio.LCD.Mode.PaleImage
+        Me.txtTotalScored.Look = GarnoLio.LCD.Mode.Classic
         Me.txtTotalScored.Name = "txtTotalScored"
         Me.txtTotalScored.Size = New System.Drawing.Size(243, 106)
         Me.txtTotalScored.TabIndex = 90
@@ -464,14 +464,14 @@ Partial Class frmMelvazo
         '
         'txtDouble
         '
-        Me.txtDouble.BackGroundFill = GarnoLio.LCD.LCDBackColor.customColor
+        Me.txtDouble.BackGroundFill = GarnoLio.LCD.LCDBackColor.Blue
         Me.txtDouble.CustomColor = False
         Me.txtDouble.Digits = 2
         Me.txtDouble.FontBlue = 100
         Me.txtDouble.FontGreen = 66
         Me.txtDouble.FontRed = 44
         Me.txtDouble.Location = New System.Drawing.Point(134, 40)
-        Me.txtDouble.Look = GarnoLio.LCD.Mode.PaleImage
+        Me.txtDouble.Look = GarnoLio.LCD.Mode.Classic
         Me.txtDouble.Name = "txtDouble"
         Me.txtDouble.Size = New System.Drawing.Size(243, 200)
         Me.txtDouble.TabIndex = 90

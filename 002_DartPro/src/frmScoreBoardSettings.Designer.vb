@@ -75,7 +75,7 @@ Partial Class frmScoreBoardSettings
         Me.lcd.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.lcd.BackGroundFill = GarnoLio.LCD.LCDBackColor.Dark
+        Me.lcd.BackGroundFill = GarnoLio.LCD.LCDBackColor.DarkGrey
         Me.lcd.CustomColor = False
         Me.lcd.Digits = 3
         Me.lcd.FontBlue = CType(100, Byte)
