@@ -163,7 +163,7 @@ Public Class frm1on1Remote
                 txtChat.AppendText(f(1) & " left the game." & vbCrLf)
                 If blGameInProgress Then
                     blGameInProgress = False
-                    lblPlaying.Text = "The game was abandoned."
+                    txtChat.AppendText("The game was abandoned." & vbCrLf)
                 End If
             Case "NEW"
                 NewGame(CInt(f(1)), CInt(f(2)))

@@ -230,7 +230,7 @@ Public Class frmClientServer
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' get the DataObject from the clipboard
-        Dim iData As IDataObject = Clipboard.GetDataObject()
+        Dim iData As IDataObject = If(Clipboard.GetDataObject(), New DataObject())
 
         If (iData.GetDataPresent(DataFormats.Text)) Then
             Dim strTmp As String = CType(iData.GetData(DataFormats.Text), String)
