@@ -516,60 +516,11 @@ Public Class frm1on1Remote
     End Sub
 
     Public Sub ExportToHTML()
-        Dim dialog As New SaveFileDialog
-        dialog.DefaultExt = "html"
-        dialog.Filter = "html files|*.html"
-        dialog.Title = "Save database to HTML"
-        dialog.RestoreDirectory = True
-        If dialog.ShowDialog() <> DialogResult.OK Then Exit Sub
-        Try
-            Dim SW As New StreamWriter(dialog.FileName, False)
-            SW.Write("<html><head><title>Database</title></head><body>")
-            SW.Write("<div align='center'><h1>My Remote 501 Database<br></h1></div>")
-            SW.Write("<table width='90%' border='0' align='center' cellpadding='1' cellspacing='0' bgcolor='#AFB5BD'><tr><td><table width='100%' border='0' cellpadding='0' bgcolor='#FFFFFF'><tr bgcolor='#F7F7F8'>")
-            For Each Column As ColumnHeader In lvDatabase.Columns
-                SW.Write("<td><strong><font face='Verdana' size='2'>" & Column.Text & "</font></strong></td>")
-            Next
-            SW.Write("</tr>")
-            For Each Item As ListViewItem In lvDatabase.Items
-                SW.Write("<tr>")
-                For Each Column As ColumnHeader In lvDatabase.Columns
-                    SW.Write("<td>" & System.Net.WebUtility.HtmlEncode(Item.SubItems(Column.Index).Text) & "</td>")
-                Next
-                SW.Write("</tr>")
-            Next
-            SW.Write("</table></td></tr></table></body></html>")
-            SW.Close()
-        Catch ex As Exception
-            MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+        ExportListViewToHTML(lvDatabase, "My Remote 501 Database")
     End Sub
 
     Public Sub ExportToExcel()
-        Dim dialog As New SaveFileDialog
-        dialog.DefaultExt = "csv"
-        dialog.Filter = "csv files|*.csv"
-        dialog.Title = "Save database to Excel"
-        dialog.RestoreDirectory = True
-        If dialog.ShowDialog() <> DialogResult.OK Then Exit Sub
-        Try
-            Dim SW As New StreamWriter(dialog.FileName, False)
-            Dim fields As New ArrayList
-            For Each Column As ColumnHeader In lvDatabase.Columns
-                fields.Add(Column.Text)
-            Next
-            SW.WriteLine(String.Join(",", CType(fields.ToArray(GetType(String)), String())))
-            For Each Item As ListViewItem In lvDatabase.Items
-                fields.Clear()
-                For Each Column As ColumnHeader In lvDatabase.Columns
-                    fields.Add(Item.SubItems(Column.Index).Text.Replace(",", " "))
-                Next
-                SW.WriteLine(String.Join(",", CType(fields.ToArray(GetType(String)), String())))
-            Next
-            SW.Close()
-        Catch ex As Exception
-            MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+        ExportListViewToExcel(lvDatabase)
     End Sub
 
 #End Region

@@ -302,80 +302,11 @@ Partial Public Class frm501Me
 
 #Region " Export to HTML / EXCEL "
     Public Sub ExportToHTML()
-        Me.Cursor = Cursors.WaitCursor
-        Dim objSave As New SaveFileDialog
-        Try
-            objSave.DefaultExt = "html"
-            objSave.Filter = "html files|*.html"
-            objSave.Title = "Save database to HTML"
-            objSave.RestoreDirectory = True
-            If objSave.ShowDialog = DialogResult.OK Then
-                Dim objWriter As New StreamWriter(objSave.FileName, False)
-                With objWriter
-                    .Write("<html>")
-                    .Write("<head>")
-                    .Write("<title>Database</title>")
-                    .Write("</head>")
-                    .Write("<body>")
-                    .Write("<div align='center'><h1>My 501 v. Me Database<br></h1></div>")
-                    .Write("<table width='90%' border='0' align='center' cellpadding='1' cellspacing='0' bgcolor='#AFB5BD'>")
-                    .Write("<tr>")
-                    .Write("<td><table width='100%' border='0' cellpadding='0' bgcolor='#FFFFFF'>")
-                    .Write("<tr bgcolor='#F7F7F8'>")
-                    For Each objColumn As ColumnHeader In lvDatabase.Columns
-                        .Write("<td><strong><font face='Verdana' size='2' bgcolor='#F7F7F8'>" & objColumn.Text)
-                        .Write("</font></strong></td>")
-                    Next
-                    .Write("</tr>")
-                    For Each objItem As ListViewItem In lvDatabase.Items
-                        .Write("<tr>")
-                        For Each objColumn As ColumnHeader In lvDatabase.Columns
-                            .Write("<td>")
-                            .Write(objItem.SubItems(objColumn.Index).Text)
-                            .Write("</td>")
-                        Next
-                        .Write("</tr>")
-                    Next
-                    .Write("</table>")
-                    .Write("</table>")
-                    .Write("</html>")
-                    .Close()
-                End With
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-        Me.Cursor = Cursors.Default
+        ExportListViewToHTML(lvDatabase, "My 501 v. Me Database")
     End Sub
 
     Public Sub ExportToExcel()
-        Me.Cursor = Cursors.WaitCursor
-        Dim objSave As New SaveFileDialog
-        Try
-            objSave.DefaultExt = "csv"
-            objSave.Filter = "csv files|*.csv"
-            objSave.Title = "Save database to Excel"
-            objSave.RestoreDirectory = True
-            If objSave.ShowDialog = DialogResult.OK Then
-                Dim objWriter As New StreamWriter(objSave.FileName, False)
-                Dim strColumns As String = ""
-                For Each objColumn As ColumnHeader In lvDatabase.Columns
-                    strColumns = strColumns & objColumn.Text & ","
-                Next
-                objWriter.WriteLine(strColumns.TrimEnd(","c))
-                For Each objItem As ListViewItem In lvDatabase.Items
-                    strColumns = ""
-                    For Each objColumn As ColumnHeader In lvDatabase.Columns
-                        strColumns = strColumns & objItem.SubItems(objColumn.Index).Text & ","
-                    Next
-                    objWriter.WriteLine(strColumns.TrimEnd(","c))
-                Next
-                objWriter.Close()
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-        Me.Cursor = Cursors.Default
+        ExportListViewToExcel(lvDatabase)
     End Sub
 #End Region
 

@@ -365,70 +365,11 @@ Partial Public Class frmCricket
 #Region " Export "
 
     Public Sub ExportToHTML()
-        Me.Cursor = Cursors.WaitCursor
-        Try
-            Dim dialog As New SaveFileDialog
-            dialog.DefaultExt = "html"
-            dialog.Filter = "html files|*.html"
-            dialog.Title = "Save database to HTML"
-            dialog.RestoreDirectory = True
-            If dialog.ShowDialog() = DialogResult.OK Then
-                Dim SW As New StreamWriter(dialog.FileName, False)
-                SW.Write("<html><head><title>Database</title></head><body>")
-                SW.Write("<div align='center'><h1>My Single Cricket Database<br></h1></div>")
-                SW.Write("<table width='90%' border='0' align='center' cellpadding='1' cellspacing='0' bgcolor='#AFB5BD'>")
-                SW.Write("<tr><td><table width='100%' border='0' cellpadding='0' bgcolor='#FFFFFF'>")
-                SW.Write("<tr bgcolor='#F7F7F8'>")
-                For Each Column As ColumnHeader In lvDatabase.Columns
-                    SW.Write("<td><strong><font face='Verdana' size='2'>" & Column.Text & "</font></strong></td>")
-                Next
-                SW.Write("</tr>")
-                For Each Item As ListViewItem In lvDatabase.Items
-                    SW.Write("<tr>")
-                    For Each Column As ColumnHeader In lvDatabase.Columns
-                        SW.Write("<td>" & Item.SubItems(Column.Index).Text & "</td>")
-                    Next
-                    SW.Write("</tr>")
-                Next
-                SW.Write("</table></td></tr></table></body></html>")
-                SW.Close()
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML." _
-                            , "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-        Me.Cursor = Cursors.Default
+        ExportListViewToHTML(lvDatabase, "My Single Cricket Database")
     End Sub
 
     Public Sub ExportToExcel()
-        Me.Cursor = Cursors.WaitCursor
-        Try
-            Dim Dialog As New SaveFileDialog
-            Dialog.DefaultExt = "csv"
-            Dialog.Filter = "csv files|*.csv"
-            Dialog.Title = "Save database to Excel"
-            Dialog.RestoreDirectory = True
-            If Dialog.ShowDialog() = DialogResult.OK Then
-                Dim SW As New StreamWriter(Dialog.FileName, False)
-                Dim ExcelStrings As String = ""
-                For Each Column As ColumnHeader In lvDatabase.Columns
-                    ExcelStrings &= Column.Text & ","
-                Next
-                SW.WriteLine(ExcelStrings.TrimEnd(CChar(",")))
-                For Each Item As ListViewItem In lvDatabase.Items
-                    ExcelStrings = ""
-                    For Each Column As ColumnHeader In lvDatabase.Columns
-                        ExcelStrings &= Item.SubItems(Column.Index).Text & ","
-                    Next
-                    SW.WriteLine(ExcelStrings.TrimEnd(CChar(",")))
-                Next
-                SW.Close()
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel." _
-                            , "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-        Me.Cursor = Cursors.Default
+        ExportListViewToExcel(lvDatabase)
     End Sub
 
 #End Region
