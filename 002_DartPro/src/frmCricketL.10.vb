@@ -534,6 +534,7 @@ Partial Public Class frmCricketL
                     dr = DsLCricket1.tblCricket.Rows.Find(strKey)
                     dr.Delete()
                     OleDbDataAdapter1.Update(DsLCricket1)
+                    lstItems.Remove(lvDatabase.SelectedItems.Item(0))
                     lvDatabase.Items.Remove(lvDatabase.SelectedItems.Item(0))
                     If Not lvDatabase.Items.Count = 0 Then
                         lvDatabase.Items(0).Focused = True
@@ -549,6 +550,7 @@ Partial Public Class frmCricketL
                             strKey = CType(lvDatabase.Items.Item(ic).Tag, String)
                             drow = DsLCricket1.tblCricket.Rows.Find(strKey)
                             drow.Delete()
+                            lstItems.Remove(lvDatabase.Items(ic))
                             lvDatabase.Items.RemoveAt(ic)
                         End If
                     Next

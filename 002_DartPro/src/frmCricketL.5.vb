@@ -558,6 +558,7 @@ Public Sub Save()
     item.Tag = Me.intID
     item.UseItemStyleForSubItems = False
     Me.lvDatabase.Items.AddRange(New ListViewItem() {item})
+    lstItems.Add(item)
     cmdGetIdentity.Dispose()
     cmdGetIdentity = Nothing
 
