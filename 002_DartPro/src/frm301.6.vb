@@ -477,6 +477,9 @@ Partial Public Class frm301
     End Sub
 
     Private Sub frm301_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Mono validates every control here, and the empty data-bound history boxes (no saved game
+        ' yet) would cancel the close.
+        e.Cancel = False
 
         ' Pending dataset changes are written to the database before the layouts are saved.
         OleDbDataAdapter1.Update(DsDartPro1)

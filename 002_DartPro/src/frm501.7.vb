@@ -233,6 +233,9 @@ Partial Public Class frm501
 #End Region
 #Region " Form closing "
     Private Sub frm501_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        ' Mono validates every control here, and the empty data-bound history boxes (no saved game
+        ' yet) would cancel the close.
+        e.Cancel = False
         ' Pending dataset changes are written to the database first. The column, grid and layout
         ' settings are saved after that.
         OleDbDataAdapter1.Update(DsDartPro1)

@@ -1,6 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports TD.SandBar
+Imports System.Linq
 Public Class frmContainer
 
 #Region " Windows Form Designer generated code "
@@ -72,6 +73,8 @@ Public Class frmContainer
     Private Sub frmContainer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CT.frmContainer = Me
         AddHandler cboGames.ComboBox.SelectedIndexChanged, AddressOf GamesSelected
+        ' Mono raises no MdiChildActivate when a child closes and another (or none) becomes active.
+        AddHandler Controls.OfType(Of MdiClient)().First().ControlRemoved, AddressOf frmContainer_MdiChildActivate
         Dim c_strStartUpState, c_strStartUpForm As String
 
         c_strStartUpState = ini.ReadString("DartPro General Settings", "StartUpState", "Maximized")
@@ -600,7 +603,9 @@ Public Class frmContainer
     End Sub
 
     Private Sub frmContainer_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-
+        ' Mono validates every control of every game here (Windows only the focused one), and an
+        ' empty data-bound history box of 301 or 501 would cancel the close.
+        e.Cancel = False
         Select Case Me.WindowState
             Case FormWindowState.Minimized
                 ini.Write("DartPro General Settings", "StartUpState", "Minimized")
