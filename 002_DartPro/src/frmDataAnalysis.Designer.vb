@@ -200,6 +200,7 @@ Partial Class frmDataAnalysis
         'frmDataAnalysis
         '
         Me.AcceptButton = Me.btnGo
+        Me.AutoScale = False
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(249, Byte), CType(249, Byte), CType(249, Byte))
         Me.ClientSize = New System.Drawing.Size(782, 512)
