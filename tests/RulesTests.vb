@@ -96,6 +96,8 @@ Public Class RulesTests
             Assert.Equal("13.09", dlg.txt1DartUit.Text)
             dlg.Close()
         End Using
+        ' The program starts with no game under way: the next test that plays 301 or 501 does too.
+        intScore301 = 0 : intDartCount301 = 0 : intScore501 = 0 : intDartCount501 = 0
     End Sub
 
     <Fact>
@@ -149,6 +151,7 @@ Public Class RulesTests
             Assert.Equal("", game.txt100.Text) : Assert.Equal("", game.txt9DartAvg.Text)
             Assert.Equal("160.00", game.txt3Dart.Text)
         End Using
+        intScore501 = 0 : intDartCount501 = 0
     End Sub
 
     <Fact>

@@ -36,10 +36,9 @@ Partial Public Class frm301
         Ds301History1.Clear()
         OleDbDataAdapter2.Fill(Ds301History1)
 
-        Dim tLoadDatabase As New System.Threading.Thread(AddressOf LoadDataBases)
-        ' A background thread does not keep the application running after the form closes.
-        tLoadDatabase.IsBackground = True
-        tLoadDatabase.Start()
+        ' The lists are filled on the form's own thread once Load has returned: filled from another
+        ' thread they raced the showing form's controls, which are not thread-safe.
+        BeginInvoke(New MethodInvoker(AddressOf LoadDataBases))
     End Sub
 #End Region
 

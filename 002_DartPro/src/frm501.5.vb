@@ -33,10 +33,9 @@ Partial Public Class frm501
         CT.frmContainer.mnu501.Enabled = False
         Ds501History1.Clear()
         OleDbDataAdapter2.Fill(Ds501History1)
-        Dim Thr As New Thread(AddressOf LoadDataBases)
-        ' As a background thread it does not keep the application running after the forms close.
-        Thr.IsBackground = True
-        Thr.Start()
+        ' The lists are filled on the form's own thread once Load has returned: filled from another
+        ' thread they raced the showing form's controls, which are not thread-safe.
+        BeginInvoke(New MethodInvoker(AddressOf LoadDataBases))
     End Sub
     Public Sub RestoreUserSettings()
         SetScoreboard()

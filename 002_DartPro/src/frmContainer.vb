@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports TD.SandBar
-Imports System.Linq
 Public Class frmContainer
 
 #Region " Windows Form Designer generated code "
@@ -74,7 +73,9 @@ Public Class frmContainer
         CT.frmContainer = Me
         AddHandler cboGames.ComboBox.SelectedIndexChanged, AddressOf GamesSelected
         ' Mono raises no MdiChildActivate when a child closes and another (or none) becomes active.
-        AddHandler Controls.OfType(Of MdiClient)().First().ControlRemoved, AddressOf frmContainer_MdiChildActivate
+        For Each c As Control In Controls
+            If TypeOf c Is MdiClient Then AddHandler c.ControlRemoved, AddressOf frmContainer_MdiChildActivate
+        Next
         Dim c_strStartUpState, c_strStartUpForm As String
 
         c_strStartUpState = ini.ReadString("DartPro General Settings", "StartUpState", "Maximized")

@@ -39,11 +39,9 @@ Private Sub frmCricketL_Load(ByVal sender As System.Object, ByVal e As System.Ev
     ' set new game button to be active
     btnNewGame.Focus()
 
-    ' start thread to load databases
-    Dim t As New Threading.Thread(AddressOf LoadDataBases)
-    ' As a background thread it does not keep the process alive if the form closes while loading.
-    t.IsBackground = True
-    t.Start()
+    ' The lists are filled on the form's own thread once Load has returned: filled from another
+    ' thread they raced the showing form's controls, which are not thread-safe.
+    BeginInvoke(New MethodInvoker(AddressOf LoadDataBases))
 End Sub
 
 Public Sub RestoreUserSettings()

@@ -21,11 +21,9 @@ Partial Public Class frmMelvazo
         CT.frmContainer.btnMelvazo.Enabled = False
         CT.frmContainer.mnuMelvazo.Enabled = False
 
-        ' Loading the database in a seperate thread to avoid ui locking
-        Dim DatabaseLoader As New System.Threading.Thread(New ThreadStart(AddressOf LoadDatabase))
-        ' A background thread does not keep the process alive when the application closes.
-        DatabaseLoader.IsBackground = True
-        DatabaseLoader.Start()
+        ' The lists are filled on the form's own thread once Load has returned: filled from another
+        ' thread they raced the showing form's controls, which are not thread-safe.
+        BeginInvoke(New MethodInvoker(AddressOf LoadDatabase))
     End Sub
 
 #Region "User Settings"
