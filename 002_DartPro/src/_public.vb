@@ -1172,4 +1172,28 @@ Module _public
                 Return "Double"
         End Select
     End Function
+
+    ''' <summary>
+    ''' Applies the scoreboard look that frmScoreBoardSettings saves to the given LCDs; the games
+    ''' written after the first ones share it.
+    ''' </summary>
+    Public Sub ApplyScoreboardLook(ByVal ini As Org.Mentalis.Files.IniReader, ByVal ParamArray boards() As GarnoLio.LCD)
+        For Each board As GarnoLio.LCD In boards
+            board.Look = CType(ini.ReadInteger("DartPro General Settings", "Look", 1), GarnoLio.LCD.Mode)
+            board.BackGroundFill = CType(ini.ReadInteger("DartPro General Settings", "BGColor", 0), GarnoLio.LCD.LCDBackColor)
+            board.CustomColor = ini.ReadBoolean("DartPro General Settings", "LCDCustomColor", False)
+            board.FontRed = ini.ReadInteger("DartPro General Settings", "LCDRed", 44)
+            board.FontGreen = ini.ReadInteger("DartPro General Settings", "LCDGreen", 66)
+            board.FontBlue = ini.ReadInteger("DartPro General Settings", "LCDBlue", 100)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds a positional (?) parameter with its value to a command of the new games.
+    ''' </summary>
+    Public Sub AddParameter(ByVal cmd As System.Data.OleDb.OleDbCommand, ByVal Name As String, ByVal Type As System.Data.OleDb.OleDbType, ByVal Value As Object)
+        Dim prm As New System.Data.OleDb.OleDbParameter(Name, Type, 0, Name)
+        prm.Value = Value
+        cmd.Parameters.Add(prm)
+    End Sub
 End Module

@@ -84,14 +84,7 @@ Public Class frm1on1Remote
     End Sub
 
     Public Sub SetScoreboard()
-        For Each lcd As GarnoLio.LCD In New GarnoLio.LCD() {lblScore1, lblScore2}
-            lcd.Look = ini.ReadInteger("DartPro General Settings", "Look", 1)
-            lcd.BackGroundFill = ini.ReadInteger("DartPro General Settings", "BGColor", 0)
-            lcd.CustomColor = ini.ReadBoolean("DartPro General Settings", "LCDCustomColor", False)
-            lcd.FontRed = ini.ReadInteger("DartPro General Settings", "LCDRed", 44)
-            lcd.FontGreen = ini.ReadInteger("DartPro General Settings", "LCDGreen", 66)
-            lcd.FontBlue = ini.ReadInteger("DartPro General Settings", "LCDBlue", 100)
-        Next
+        ApplyScoreboardLook(ini, lblScore1, lblScore2)
     End Sub
 
 #Region " Network "

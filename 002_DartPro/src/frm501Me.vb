@@ -93,14 +93,7 @@ Partial Public Class frm501Me
     End Sub
 
     Public Sub SetScoreboard()
-        For Each lcdBoard As GarnoLio.LCD In New GarnoLio.LCD() {lblScore, lblOpponent}
-            lcdBoard.Look = CType(ini.ReadInteger("DartPro General Settings", "Look", 1), LCD.Mode)
-            lcdBoard.BackGroundFill = CType(ini.ReadInteger("DartPro General Settings", "BGColor", 0), LCD.LCDBackColor)
-            lcdBoard.CustomColor = ini.ReadBoolean("DartPro General Settings", "LCDCustomColor", False)
-            lcdBoard.FontRed = ini.ReadInteger("DartPro General Settings", "LCDRed", 44)
-            lcdBoard.FontGreen = ini.ReadInteger("DartPro General Settings", "LCDGreen", 66)
-            lcdBoard.FontBlue = ini.ReadInteger("DartPro General Settings", "LCDBlue", 100)
-        Next
+        ApplyScoreboardLook(ini, lblScore, lblOpponent)
     End Sub
 #End Region
 
@@ -246,12 +239,6 @@ Partial Public Class frm501Me
 #End Region
 
 #Region " Save / Delete "
-    Private Sub AddParameter(ByVal cmd As OleDbCommand, ByVal Name As String, ByVal Type As OleDbType, ByVal Value As Object)
-        Dim prm As New OleDbParameter(Name, Type, 0, Name)
-        prm.Value = Value
-        cmd.Parameters.Add(prm)
-    End Sub
-
     ''' <summary>
     ''' Writes the finished game to tbl501Me and starts a new one against the same saved game.
     ''' </summary>

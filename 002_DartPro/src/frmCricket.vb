@@ -278,12 +278,7 @@ Partial Public Class frmCricket
     End Sub
 
     Public Sub SetScoreboard()
-        txtTotalPoints.Look = ini.ReadInteger("DartPro General Settings", "Look", 1)
-        txtTotalPoints.BackGroundFill = ini.ReadInteger("DartPro General Settings", "BGColor", 0)
-        txtTotalPoints.CustomColor = ini.ReadBoolean("DartPro General Settings", "LCDCustomColor", False)
-        txtTotalPoints.FontRed = ini.ReadInteger("DartPro General Settings", "LCDRed", 44)
-        txtTotalPoints.FontGreen = ini.ReadInteger("DartPro General Settings", "LCDGreen", 66)
-        txtTotalPoints.FontBlue = ini.ReadInteger("DartPro General Settings", "LCDBlue", 100)
+        ApplyScoreboardLook(ini, txtTotalPoints)
     End Sub
 
 #End Region

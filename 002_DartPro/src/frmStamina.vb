@@ -190,12 +190,7 @@ Partial Public Class frmStamina
     End Sub
 
     Public Sub SetScoreboard()
-        lblAverage.Look = ini.ReadInteger("DartPro General Settings", "Look", 1)
-        lblAverage.BackGroundFill = ini.ReadInteger("DartPro General Settings", "BGColor", 0)
-        lblAverage.CustomColor = ini.ReadBoolean("DartPro General Settings", "LCDCustomColor", False)
-        lblAverage.FontRed = ini.ReadInteger("DartPro General Settings", "LCDRed", 44)
-        lblAverage.FontGreen = ini.ReadInteger("DartPro General Settings", "LCDGreen", 66)
-        lblAverage.FontBlue = ini.ReadInteger("DartPro General Settings", "LCDBlue", 100)
+        ApplyScoreboardLook(ini, lblAverage)
     End Sub
 
 #End Region
