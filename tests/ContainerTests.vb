@@ -136,6 +136,47 @@ Public Class ContainerTests
     End Sub
 
     <Fact>
+    Public Sub AtTheDefaultWidthTheCloseButtonStaysOnTheBarAndTheOverflowListClosesOnAChoice()
+        Dim c As frmContainer = Start()
+        Try
+            c.Width = 800
+            Dim bar As ToolStrip = c.ToolBar1
+            bar.OverflowButton.ShowDropDown()
+            Pump()
+            Dim cricket As ToolStripItem = Item(bar, "Cricket")
+            Assert.True(cricket.IsOnOverflow)
+            cricket.PerformClick()
+            Pump()
+            Assert.False(bar.OverflowButton.DropDown.Visible)
+            Assert.Equal("frmCricketL", c.ActiveMdiChild.Name)
+            Assert.Equal(ToolStripItemPlacement.Main, bar.Items.Cast(Of ToolStripItem)().First(Function(i) i.ToolTipText = "Close current game").Placement)
+        Finally
+            c.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HomeIsHandedToTheSystemsOpenerAndDartProStaysOpen()
+        Dim opened As String = IO.Path.Combine(IO.Path.GetTempPath(), "dartpro-links-" & Guid.NewGuid().ToString("N"))
+        ' xdg-open hands the link to $BROWSER, here one that makes a folder of it.
+        Environment.SetEnvironmentVariable("BROWSER", "mkdir -p " & opened & "/%s")
+        Dim c As frmContainer = Start()
+        Try
+            CType(c.ToolBar2, ToolStrip).Items.Cast(Of ToolStripItem)().First(Function(i) i.ToolTipText = "DartPro HomePage").PerformClick()
+            Dim until As Date = Now.AddSeconds(10)
+            Do Until IO.Directory.Exists(opened & "/http:/www.maker.example/dartpro") OrElse Now > until
+                Pump(100)
+            Loop
+            Assert.True(IO.Directory.Exists(opened & "/http:/www.maker.example/dartpro"))
+            Assert.True(c.Visible)
+        Finally
+            c.Close()
+            Environment.SetEnvironmentVariable("BROWSER", Nothing)
+            If IO.Directory.Exists(opened) Then IO.Directory.Delete(opened, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WindowMenuTilesAndCascadesTheOpenGames()
         Dim c As frmContainer = Start()
         Try
@@ -164,6 +205,10 @@ Public Class ContainerTests
             calc.btnOK.PerformClick()
             Assert.NotEqual(0, calc.ListView1.Items.Count)
             Assert.Equal("There are " & calc.ListView1.Items.Count & " reasonable finishes", calc.label.Text)
+            ' 170 is answered with a fixed row; the status bar counts it, not the 100's finishes.
+            calc.txtScore.Text = "170"
+            calc.btnOK.PerformClick()
+            Assert.StartsWith("DartPro found 1 finishes", calc.StatusBar1.Text)
 
             ' A second click only says that the calculator is open.
             Dim said As String = Nothing
@@ -264,6 +309,7 @@ Public Class ContainerTests
         Dim c As frmContainer = Start()
         Try
             ClickItem(c.ToolBar1, "301")
+            c.SetBounds(100, 120, 820, 600)
         Finally
             c.Close()
         End Try
@@ -274,6 +320,7 @@ Public Class ContainerTests
         c = Start(fresh:=False)
         Try
             Assert.Equal("frm301", c.ActiveMdiChild.Name)
+            Assert.Equal(New Rectangle(100, 120, 820, 600), c.Bounds)
             Assert.Equal("Single 301", c.cboGames.ControlText)
             Assert.False(Item(c.ToolBar1, "301").Enabled)
         Finally

@@ -191,6 +191,11 @@ Public Class GameTests
                     ' One hit on double 1 (27 + 2), then misses on 2 to 6: 29 - 4 - 6 - 8 - 10 - 12 busts.
                     For Each hits As String In New String() {"1", "0", "0", "0", "0", "0"}
                         game.txtHit.Text = hits : game.btnSubmit.PerformClick()
+                        ' A miss taken back leaves 1 hit of 3 darts, shown as a percentage.
+                        If hits = "1" Then
+                            game.txtHit.Text = "0" : game.btnSubmit.PerformClick() : game.btnCancel.PerformClick()
+                            Assert.Equal("33.33%", game.txtPercentage.Text)
+                        End If
                     Next
                     Assert.True(game.btnSave.Visible)
                     game.btnSave.PerformClick()

@@ -1189,6 +1189,18 @@ Module _public
     End Sub
 
     ''' <summary>
+    ''' Opens a web or mail link with the shell; where the shell opens no links (Mono since 6.6),
+    ''' with the desktop's opener, xdg-open.
+    ''' </summary>
+    Public Sub OpenLink(ByVal Target As String)
+        Try
+            Process.Start(Target)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", Target)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Adds a positional (?) parameter with its value to a command of the new games.
     ''' </summary>
     Public Sub AddParameter(ByVal cmd As System.Data.OleDb.OleDbCommand, ByVal Name As String, ByVal Type As System.Data.OleDb.OleDbType, ByVal Value As Object)

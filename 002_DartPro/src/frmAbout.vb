@@ -36,7 +36,7 @@ Public Class frmAbout
         ' Only targets beginning with "mailto" are handed to the shell; any other LinkData makes
         ' the click do nothing.
         If Not (Target = Nothing) And Target.StartsWith("mailto") Then
-            Process.Start(Target)
+            OpenLink(Target)
         End If
 
     End Sub
@@ -45,7 +45,7 @@ Public Class frmAbout
         Dim Target As String = CStr(e.Link.LinkData)
 
         If Not (Target = Nothing) And Target.StartsWith("http://www") Then
-            Process.Start(Target)
+            OpenLink(Target)
         End If
 
     End Sub
@@ -54,7 +54,7 @@ Public Class frmAbout
         Dim Target As String = CStr(e.Link.LinkData)
 
         If Not (Target = Nothing) And Target.StartsWith("http://www") Then
-            Process.Start(Target)
+            OpenLink(Target)
         End If
 
     End Sub

@@ -89,6 +89,7 @@ Public Class frmContainer
             Dim dblStartTop As Integer = (dblCurHeight - Me.Height) / 2
             Dim dblStartLeft As Integer = (dblCurWidth - Me.Width) / 2
 
+            Me.StartPosition = FormStartPosition.Manual
             Me.Top = ini.ReadInteger("DartPro General Settings", "StartUpTop", dblStartTop)
             Me.Left = ini.ReadInteger("DartPro General Settings", "StartUpLeft", dblStartLeft)
             Me.Height = ini.ReadInteger("DartPro General Settings", "StartUpHeight", 570)
@@ -693,14 +694,14 @@ Public Class frmContainer
     End Function
 
     Private Sub mnuHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHome.Activate
-        System.Diagnostics.Process.Start("http://www.maker.example/dartpro")
+        OpenLink("http://www.maker.example/dartpro")
     End Sub
     Private Sub mnuDonate_Activate(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDonate.Activate
-        System.Diagnostics.Process.Start("https://www.paypal.com/xclick/business=donations%40maker%2eexample&item_name=DartPro&no_shipping=0&no_note=1&tax=0&currency_code=EUR")
+        OpenLink("https://www.paypal.com/xclick/business=donations%40maker%2eexample&item_name=DartPro&no_shipping=0&no_note=1&tax=0&currency_code=EUR")
     End Sub
 
     Private Sub mnuMail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMail.Activate
-        System.Diagnostics.Process.Start("mailto:dartpro@maker.example")
+        OpenLink("mailto:dartpro@maker.example")
     End Sub
 
 

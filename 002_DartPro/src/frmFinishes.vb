@@ -178,6 +178,7 @@ Public Class frmFinishes
         lngEnd = Now.Ticks
         ' Ticks divided by 10,000,000 gives seconds, shown to two decimals. For example, 2,500,000
         ' ticks shows as 0.25.
+        intCount = ListView1.Items.Count
         StatusBar1.Text = "DartPro found " + intCount.ToString + " finishes in " + Format((lngEnd - lngStart) / 10000000, "N").ToString + " seconds."
     End Sub
     Sub AllFinishes()
@@ -300,6 +301,7 @@ Public Class frmFinishes
         lvFinishesSorter.Order = intFinishesSortOrder
         ListView1.Sort() 'Sort the values
         lngEnd = Now.Ticks
+        intCount = ListView1.Items.Count
         StatusBar1.Text = "DartPro found " + intCount.ToString + " finishes in " + Format((lngEnd - lngStart) / 10000000, "N").ToString + " seconds."
     End Sub
     ''' <summary>

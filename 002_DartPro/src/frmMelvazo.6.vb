@@ -355,7 +355,7 @@ Partial Public Class frmMelvazo
         txtTotalScored.Text = intTotalScored.ToString
         lvRounds.Items.RemoveAt(lvRounds.Items.Count - 1)
         dblPercentage = CDbl(intTotalHit / intThrows)
-        txtPercentage.Text = Format(dblPercentage, "Fixed").ToString
+        txtPercentage.Text = FormatPercent(dblPercentage).ToString
         txtThrows.Text = (CDbl(intThrows / 3)).ToString
         txtHitjes.Text = intTotalHit.ToString
 

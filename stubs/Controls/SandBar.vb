@@ -33,13 +33,23 @@ Namespace TD.SandBar
         Private _beginGroup As Boolean
         Private _image As Image
         Private _imageIndex As Integer = -1
+        Private _importance As ToolBarItemImportance
 
         Protected Sub New(ByVal item As ToolStripItem)
             StripItem = item
             Separator.Available = False
         End Sub
 
+        ''' <summary>A High item stays on the bar and never goes to the overflow list.</summary>
         Public Property Importance As ToolBarItemImportance
+            Get
+                Return _importance
+            End Get
+            Set(ByVal value As ToolBarItemImportance)
+                _importance = value
+                StripItem.Overflow = If(value = ToolBarItemImportance.High, ToolStripItemOverflow.Never, ToolStripItemOverflow.AsNeeded)
+            End Set
+        End Property
 
         Public Overridable Property Text As String
             Get
@@ -217,6 +227,8 @@ Namespace TD.SandBar
         End Property
 
         Private Sub OnItemClick(ByVal sender As Object, ByVal e As EventArgs)
+            ' Mono leaves the overflow list open when the click disables its entry.
+            If StripItem.IsOnOverflow Then Bar.OverflowButton.HideDropDown()
             RaiseEvent Activate(Me, EventArgs.Empty)
             If BuddyMenu IsNot Nothing Then BuddyMenu.PerformActivate()
         End Sub
