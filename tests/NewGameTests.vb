@@ -164,7 +164,7 @@ Public Class NewGameTests
             Assert.Equal("20 (MPR)", game.lblTarget.Text)
             Dim count As Integer = game.lvMPR.Items.Count
             For Each marks As Integer In New Integer() {3, 5}
-                game.nmHits.Value = marks : game.btnSubmit.PerformClick()
+                game.nmHits.Text = marks.ToString : game.btnSubmit.PerformClick()
             Next
             Assert.Equal("4.00", game.txtScore.Text)
             game.btnSave.PerformClick()
