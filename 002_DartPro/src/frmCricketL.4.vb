@@ -623,7 +623,7 @@ Partial Public Class frmCricketL
         Me.lbl191.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl191.Location = New System.Drawing.Point(13, 169)
         Me.lbl191.Name = "lbl191"
-        Me.lbl191.Size = New System.Drawing.Size(63, 40)
+        Me.lbl191.Size = New System.Drawing.Size(63, 45)
         Me.lbl191.TabIndex = 162
         Me.lbl191.Text = "19"
         Me.lbl191.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -636,7 +636,7 @@ Partial Public Class frmCricketL
         Me.lblB1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lblB1.Location = New System.Drawing.Point(13, 399)
         Me.lblB1.Name = "lblB1"
-        Me.lblB1.Size = New System.Drawing.Size(63, 40)
+        Me.lblB1.Size = New System.Drawing.Size(63, 45)
         Me.lblB1.TabIndex = 167
         Me.lblB1.Text = "B"
         Me.lblB1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -649,7 +649,7 @@ Partial Public Class frmCricketL
         Me.lbl151.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl151.Location = New System.Drawing.Point(13, 353)
         Me.lbl151.Name = "lbl151"
-        Me.lbl151.Size = New System.Drawing.Size(63, 40)
+        Me.lbl151.Size = New System.Drawing.Size(63, 45)
         Me.lbl151.TabIndex = 166
         Me.lbl151.Text = "15"
         Me.lbl151.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -662,7 +662,7 @@ Partial Public Class frmCricketL
         Me.lbl161.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl161.Location = New System.Drawing.Point(13, 307)
         Me.lbl161.Name = "lbl161"
-        Me.lbl161.Size = New System.Drawing.Size(63, 40)
+        Me.lbl161.Size = New System.Drawing.Size(63, 45)
         Me.lbl161.TabIndex = 165
         Me.lbl161.Text = "16"
         Me.lbl161.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -675,7 +675,7 @@ Partial Public Class frmCricketL
         Me.lbl171.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl171.Location = New System.Drawing.Point(13, 261)
         Me.lbl171.Name = "lbl171"
-        Me.lbl171.Size = New System.Drawing.Size(63, 40)
+        Me.lbl171.Size = New System.Drawing.Size(63, 45)
         Me.lbl171.TabIndex = 164
         Me.lbl171.Text = "17"
         Me.lbl171.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -688,7 +688,7 @@ Partial Public Class frmCricketL
         Me.lbl181.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl181.Location = New System.Drawing.Point(13, 215)
         Me.lbl181.Name = "lbl181"
-        Me.lbl181.Size = New System.Drawing.Size(63, 40)
+        Me.lbl181.Size = New System.Drawing.Size(63, 45)
         Me.lbl181.TabIndex = 163
         Me.lbl181.Text = "18"
         Me.lbl181.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -788,7 +788,7 @@ Partial Public Class frmCricketL
         Me.lbl201.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl201.Location = New System.Drawing.Point(13, 123)
         Me.lbl201.Name = "lbl201"
-        Me.lbl201.Size = New System.Drawing.Size(63, 40)
+        Me.lbl201.Size = New System.Drawing.Size(63, 45)
         Me.lbl201.TabIndex = 161
         Me.lbl201.Text = "20"
         Me.lbl201.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1172,7 +1172,7 @@ Partial Public Class frmCricketL
         Me.lbl202.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl202.Location = New System.Drawing.Point(498, 123)
         Me.lbl202.Name = "lbl202"
-        Me.lbl202.Size = New System.Drawing.Size(63, 40)
+        Me.lbl202.Size = New System.Drawing.Size(63, 45)
         Me.lbl202.TabIndex = 161
         Me.lbl202.Text = "20"
         Me.lbl202.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1308,7 +1308,7 @@ Partial Public Class frmCricketL
         Me.lbl192.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl192.Location = New System.Drawing.Point(498, 169)
         Me.lbl192.Name = "lbl192"
-        Me.lbl192.Size = New System.Drawing.Size(63, 40)
+        Me.lbl192.Size = New System.Drawing.Size(63, 45)
         Me.lbl192.TabIndex = 162
         Me.lbl192.Text = "19"
         Me.lbl192.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1321,7 +1321,7 @@ Partial Public Class frmCricketL
         Me.lblB2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lblB2.Location = New System.Drawing.Point(498, 399)
         Me.lblB2.Name = "lblB2"
-        Me.lblB2.Size = New System.Drawing.Size(63, 40)
+        Me.lblB2.Size = New System.Drawing.Size(63, 45)
         Me.lblB2.TabIndex = 167
         Me.lblB2.Text = "B"
         Me.lblB2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1334,7 +1334,7 @@ Partial Public Class frmCricketL
         Me.lbl152.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl152.Location = New System.Drawing.Point(498, 353)
         Me.lbl152.Name = "lbl152"
-        Me.lbl152.Size = New System.Drawing.Size(63, 40)
+        Me.lbl152.Size = New System.Drawing.Size(63, 45)
         Me.lbl152.TabIndex = 166
         Me.lbl152.Text = "15"
         Me.lbl152.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1347,7 +1347,7 @@ Partial Public Class frmCricketL
         Me.lbl162.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl162.Location = New System.Drawing.Point(498, 307)
         Me.lbl162.Name = "lbl162"
-        Me.lbl162.Size = New System.Drawing.Size(63, 40)
+        Me.lbl162.Size = New System.Drawing.Size(63, 45)
         Me.lbl162.TabIndex = 165
         Me.lbl162.Text = "16"
         Me.lbl162.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1360,7 +1360,7 @@ Partial Public Class frmCricketL
         Me.lbl172.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl172.Location = New System.Drawing.Point(498, 261)
         Me.lbl172.Name = "lbl172"
-        Me.lbl172.Size = New System.Drawing.Size(63, 40)
+        Me.lbl172.Size = New System.Drawing.Size(63, 45)
         Me.lbl172.TabIndex = 164
         Me.lbl172.Text = "17"
         Me.lbl172.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1373,7 +1373,7 @@ Partial Public Class frmCricketL
         Me.lbl182.ForeColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.lbl182.Location = New System.Drawing.Point(498, 215)
         Me.lbl182.Name = "lbl182"
-        Me.lbl182.Size = New System.Drawing.Size(63, 40)
+        Me.lbl182.Size = New System.Drawing.Size(63, 45)
         Me.lbl182.TabIndex = 163
         Me.lbl182.Text = "18"
         Me.lbl182.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
