@@ -219,6 +219,8 @@ Public Class GameTests
                                    players.btnOK.PerformClick()
                                End Sub)
                     game.btnNewGame.PerformClick()
+                    ' Cancel, hidden until now, stands under the Hits lists where New Game stood.
+                    Assert.Equal(game.btnNewGame.Left, game.btnCancel.Left)
                     ' Ann closes 20 to 15 in two rounds of nine marks and the bull in the third;
                     ' Zoltan misses twice.
                     Dim numbers()() As Button = {New Button() {game.btn201, game.btn191, game.btn181}, New Button() {game.btn171, game.btn161, game.btn151}, New Button() {game.btnB1}}

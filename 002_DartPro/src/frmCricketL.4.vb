@@ -217,7 +217,6 @@ Partial Public Class frmCricketL
         Me.btnSubmit.Name = "btnSubmit"
         Me.btnSubmit.TabIndex = 105
         Me.btnSubmit.Text = "Submit"
-        Me.btnSubmit.Visible = False
         '
         'btnCancel
         '
@@ -228,7 +227,6 @@ Partial Public Class frmCricketL
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.TabIndex = 104
         Me.btnCancel.Text = "Cancel"
-        Me.btnCancel.Visible = False
         '
         'lblHit1
         '
@@ -1928,7 +1926,6 @@ Partial Public Class frmCricketL
         Me.btnSave.Size = New System.Drawing.Size(125, 23)
         Me.btnSave.TabIndex = 104
         Me.btnSave.Text = "Save Game"
-        Me.btnSave.Visible = False
         '
         'btnDiscard
         '
@@ -1940,7 +1937,6 @@ Partial Public Class frmCricketL
         Me.btnDiscard.Size = New System.Drawing.Size(125, 23)
         Me.btnDiscard.TabIndex = 104
         Me.btnDiscard.Text = "Discard Game"
-        Me.btnDiscard.Visible = False
         '
         'SandBarManager1
         '

@@ -31,6 +31,12 @@ Private Sub frmCricketL_Load(ByVal sender As System.Object, ByVal e As System.Ev
 
     ' set up default form settings
     Me.AcceptButton = btnNewGame
+    ' Hidden here, not in the designer: Mono lays out visible controls only, so buttons hidden while
+    ' the maximized form moved the rest would show at their designer places.
+    Me.btnSubmit.Visible = False
+    Me.btnCancel.Visible = False
+    Me.btnSave.Visible = False
+    Me.btnDiscard.Visible = False
 
     'Set up images
     pbPlayer1.Image = New Bitmap(Me.ImageList2.Images(0))
