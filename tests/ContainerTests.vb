@@ -28,9 +28,14 @@ Public Class ContainerTests
         Pump()
     End Sub
 
-    ' Clicks the toolbar's close button (an image only, "Close current game").
+    ' The toolbar button that shows an image only, found by its tooltip.
+    Private Shared Function Tipped(ByVal bar As ToolStrip, ByVal tip As String) As ToolStripItem
+        Return bar.Items.Cast(Of ToolStripItem)().First(Function(i) i.ToolTipText = tip)
+    End Function
+
+    ' Clicks the toolbar's close button.
     Private Shared Sub CloseGame(ByVal c As frmContainer)
-        CType(c.ToolBar1, ToolStrip).Items.Cast(Of ToolStripItem)().First(Function(i) i.ToolTipText = "Close current game").PerformClick()
+        Tipped(c.ToolBar1, "Close current game").PerformClick()
         Pump()
     End Sub
 
@@ -149,7 +154,7 @@ Public Class ContainerTests
             Pump()
             Assert.False(bar.OverflowButton.DropDown.Visible)
             Assert.Equal("frmCricketL", c.ActiveMdiChild.Name)
-            Assert.Equal(ToolStripItemPlacement.Main, bar.Items.Cast(Of ToolStripItem)().First(Function(i) i.ToolTipText = "Close current game").Placement)
+            Assert.Equal(ToolStripItemPlacement.Main, Tipped(bar, "Close current game").Placement)
         Finally
             c.Close()
         End Try
@@ -162,12 +167,8 @@ Public Class ContainerTests
         Environment.SetEnvironmentVariable("BROWSER", "mkdir -p " & opened & "/%s")
         Dim c As frmContainer = Start()
         Try
-            CType(c.ToolBar2, ToolStrip).Items.Cast(Of ToolStripItem)().First(Function(i) i.ToolTipText = "DartPro HomePage").PerformClick()
-            Dim until As Date = Now.AddSeconds(10)
-            Do Until IO.Directory.Exists(opened & "/http:/www.maker.example/dartpro") OrElse Now > until
-                Pump(100)
-            Loop
-            Assert.True(IO.Directory.Exists(opened & "/http:/www.maker.example/dartpro"))
+            Tipped(c.ToolBar2, "DartPro HomePage").PerformClick()
+            WaitFor(Function() IO.Directory.Exists(opened & "/http:/www.maker.example/dartpro"))
             Assert.True(c.Visible)
         Finally
             c.Close()

@@ -47,15 +47,6 @@ Public Class GameTests
         End Try
     End Sub
 
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(20)
-        Do Until done() OrElse Now > until
-            Pump(50)
-        Loop
-        Assert.True(done(), "timed out")
-        Pump()
-    End Sub
-
     Private Shared Function Row(ByVal item As ListViewItem) As String
         Return String.Join("|", (From s As ListViewItem.ListViewSubItem In item.SubItems Select s.Text).ToArray())
     End Function

@@ -31,6 +31,16 @@ Friend Module TestHost
         Loop
     End Sub
 
+    ''' <summary>Lets the message loop run until done() holds; fails after 20 seconds.</summary>
+    Friend Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(20)
+        Do Until done() OrElse Now > until
+            Pump(50)
+        Loop
+        Assert.True(done(), "timed out")
+        Pump()
+    End Sub
+
     ''' <summary>Clicks the toolbar or menu item with this text, as a user would.</summary>
     Friend Sub ClickItem(ByVal bar As ToolStrip, ByVal text As String)
         For Each it As ToolStripItem In bar.Items
