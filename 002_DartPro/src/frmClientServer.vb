@@ -224,7 +224,7 @@ Public Class frmClientServer
         Dim targetURL As String
         targetURL = CType(e.Link.LinkData, String)
         If targetURL Is Nothing = False And targetURL.StartsWith("http://www") Then
-            System.Diagnostics.Process.Start(targetURL)
+            OpenLink(targetURL)
         End If
     End Sub
 
