@@ -39,6 +39,9 @@ Public Class LCDTests
             ' The score itself is drawn: without text, far fewer pixels are the text colour.
             Assert.True(Differs(classic, blank) > 100)
             Assert.True(Differs(orange, Draw(lcd)) = 0)
+            ' A control a few pixels wide, as while resizing, still paints.
+            lcd.Size = New Size(3, 3)
+            Draw(lcd)
         End Using
     End Sub
 End Class

@@ -78,7 +78,9 @@ Public Class LCD
 
         If intLook = Mode.Classic Then
 
-            g.FillRectangle(New SolidBrush(Color.FromArgb(249, 249, 249)), Me.ClientRectangle)
+            Using brFill As New SolidBrush(Color.FromArgb(249, 249, 249))
+                g.FillRectangle(brFill, Me.ClientRectangle)
+            End Using
             ControlPaint.DrawBorder(e.Graphics, New Rectangle(0, 0, Me.Width, Me.Height), Color.FromArgb(127, 157, 185), ButtonBorderStyle.Solid)
             Exit Sub
         End If
@@ -233,6 +235,7 @@ Public Class LCD
         Me.ClientRectangle, c0, c1, Drawing2D.LinearGradientMode.Vertical _
         )
         e.Graphics.FillRectangle(bg, Me.ClientRectangle)
+        bg.Dispose()
 
         ' Add Border
         ControlPaint.DrawBorder(e.Graphics, New Rectangle(0, 0, Me.Width, Me.Height), cBorder, ButtonBorderStyle.Solid)
@@ -248,7 +251,7 @@ Public Class LCD
         e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
         ' Create BackLayer
-        Dim bmpShadow As New System.Drawing.Bitmap(Me.ClientSize.Width \ 4, Me.ClientSize.Height \ 4)
+        Dim bmpShadow As New System.Drawing.Bitmap(Math.Max(1, Me.ClientSize.Width \ 4), Math.Max(1, Me.ClientSize.Height \ 4))
         Dim gx As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmpShadow)
         gx.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
         gx.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
@@ -264,7 +267,9 @@ Public Class LCD
         If intLook = Mode.LCD Then
             ' The ghost digits are drawn first so the shadow and the text cover them. They start
             ' at the fixed 8,8 origin, while the text is shifted by XToff.
-            e.Graphics.DrawString(BackDigits(strText), fnt, New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(50, 255, 255, 255)), 8, 8, System.Drawing.StringFormat.GenericTypographic)
+            Using brBack As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(50, 255, 255, 255))
+                e.Graphics.DrawString(BackDigits(strText), fnt, brBack, 8, 8, System.Drawing.StringFormat.GenericTypographic)
+            End Using
         End If
 
         ' Calculate, IF needed Offset due to Textanchor and Rotation
@@ -301,16 +306,21 @@ Public Class LCD
             gx.Transform() = a1
 
             ' Now draw Shadow and get bitmap
-            gx.DrawString(strText, fnt, New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(55, 44, 66, 100)), 8 + XToff, 8 + YToff, System.Drawing.StringFormat.GenericTypographic)
+            Using brShadow As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(55, 44, 66, 100))
+                gx.DrawString(strText, fnt, brShadow, 8 + XToff, 8 + YToff, System.Drawing.StringFormat.GenericTypographic)
+            End Using
 
             ' Finaly, Draw the shadow to the Control
             e.Graphics.DrawImage(bmpShadow, Me.ClientRectangle, 0, 0, bmpShadow.Width, bmpShadow.Height, System.Drawing.GraphicsUnit.Pixel)
         End If
 
-        e.Graphics.DrawString(strText, fnt, New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(250, aFontColor.GetValue(0), aFontColor.GetValue(1), aFontColor.GetValue(2))), 8 + XToff, 8 + YToff, System.Drawing.StringFormat.GenericTypographic)
+        Using brText As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(250, aFontColor.GetValue(0), aFontColor.GetValue(1), aFontColor.GetValue(2)))
+            e.Graphics.DrawString(strText, fnt, brText, 8 + XToff, 8 + YToff, System.Drawing.StringFormat.GenericTypographic)
+        End Using
 
         ' Clear BackLayer
         gx.Dispose()
+        fnt.Dispose()
         ' The bitmap is disposed after the Graphics created from it.
         bmpShadow.Dispose()
 
@@ -343,10 +353,10 @@ Public Class LCD
             s = s & "8"
         Next
         If Score.Split(",").Length > 1 Then
-            s = s.Insert(Me.Digits - Score.Split(",")(1).ToString.Length, ",")
+            s = s.Insert(Math.Max(0, Me.Digits - Score.Split(",")(1).ToString.Length), ",")
         End If
         If Score.Split(".").Length > 1 Then
-            s = s.Insert(Me.Digits - Score.Split(".")(1).ToString.Length, ".")
+            s = s.Insert(Math.Max(0, Me.Digits - Score.Split(".")(1).ToString.Length), ".")
         End If
         Return s
     End Function
