@@ -181,12 +181,14 @@ Partial Public Class frmDoubles
                         Me.Refresh()
                         picBull.Refresh()
                     End If
+                    dlgScoutDialog.Dispose()
                 End If
 
             Case True
                 ' Checked paints the same circle with the final-bull texture.
                 g.FillEllipse(myFinalBullTextureBrush, 212, 212, 34, 34)
         End Select
+        g.Dispose()
 
     End Sub
 
