@@ -6,7 +6,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.IO
 
 Module _public
-    Public Declare Ansi Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+    Public Declare Ansi Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, ByVal hModule As Integer, ByVal dwFlags As Integer) As Integer
 
     Public Declare Unicode Function GetCurrentThemeName Lib "uxtheme.dll" (ByVal pszThemeFileName As String, ByVal dwMaxNameChars As Integer, ByVal pszColorBuff As String, ByVal cchMaxColorChars As Integer, ByVal pszSizeBuff As String, ByVal cchMaxSizeChars As Integer) As Integer
     Public ReadOnly Property AppIsXPThemed() As Boolean
@@ -41,7 +41,7 @@ Module _public
     Private Function IsAppThemed() As Boolean
     End Function
     'The name for the dll function must be "DllGetVersion" in the dll itself
-    <DllImport("Comctl32.dll", CallingConvention:=CallingConvention.Cdecl)> _
+    <DllImport("Comctl32.dll", CallingConvention:=CallingConvention.StdCall)> _
     Private Function DllGetVersion(ByRef pdvi As DLLVERSIONINFO) As Integer
     End Function
 
@@ -1102,9 +1102,11 @@ Module _public
 
             ' BinaryFormatter needs ListViewSettings to stay serializable. Any failure here, or in
             ' opening the file, ends in the empty Catch, so a failed save leaves no sign.
-            bf.Serialize(fs, MySettings)
-
-            fs.Close()
+            Try
+                bf.Serialize(fs, MySettings)
+            Finally
+                fs.Close()
+            End Try
         Catch
         End Try
     End Sub
@@ -1127,9 +1129,11 @@ Module _public
             Dim fs As New FileStream(MyFile, FileMode.Open, _
                 FileAccess.Read, FileShare.Read)
 
-            MySettings = CType(bf.Deserialize(fs), ListViewSettings)
-
-            fs.Close()
+            Try
+                MySettings = CType(bf.Deserialize(fs), ListViewSettings)
+            Finally
+                fs.Close()
+            End Try
 
             '  tell the ListViewSettings object to restore
             '   the listview's format

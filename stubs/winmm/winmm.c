@@ -1,7 +1,7 @@
 /* Stand-in for the sound call of Windows' winmm.dll (PlaySoundA), which doesn't exist here.
  * DartPro's score caller declares it as
  *   Declare Ansi Function PlaySound Lib "winmm.dll" Alias "PlaySoundA"
- *       (ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+ *       (ByVal lpszName As String, ByVal hModule As Integer, ByVal dwFlags As Integer) As Integer
  * and a Mono dllmap in DartPro.exe.config maps "winmm.dll" to this library. There is no sound
  * device: the call checks that the named file exists and is a WAV file (RIFF....WAVE), reports
  * itself on standard error as "PlaySound <file>" and returns 1 on success, 0 on failure. */
@@ -10,7 +10,7 @@
 #include <stdlib.h>
 #include <string.h>
 
-int64_t PlaySoundA(const char *name, int64_t module, int64_t flags)
+int32_t PlaySoundA(const char *name, int32_t module, int32_t flags)
 {
     char header[12];
     char *path;
