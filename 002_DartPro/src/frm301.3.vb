@@ -102,9 +102,12 @@ Partial Public Class frm301
             If IO.File.Exists(strAppPath & "\Data\VDock301.xml") Then
                 Dim dblayout As String
                 Dim reader As System.IO.TextReader = New IO.StreamReader(strAppPath & "\Data\VDock301.xml")
-                dblayout = reader.ReadToEnd
-                SandDockManager1.SetLayout(dblayout)
-                reader.Close()
+                Try
+                    dblayout = reader.ReadToEnd
+                    SandDockManager1.SetLayout(dblayout)
+                Finally
+                    reader.Close()
+                End Try
             End If
 
         Catch ex As Exception
@@ -220,10 +223,10 @@ Partial Public Class frm301
             Uit.txt180Uit.Text = txt180.Text
             Uit.txt1DartUit.Text = Format(dbl1Dart, "Fixed")
             Uit.txt3DartUit.Text = Format(dbl3Dart, "Fixed")
-            Uit.ShowDialog()
             Uit.nmDarts.InterceptArrowKeys = True
-            Uit.nmDarts.Focus()
+            Uit.ActiveControl = Uit.nmDarts
             Uit.AcceptButton = Uit.btnOK
+            Uit.ShowDialog()
             If Uit.DialogResult = DialogResult.OK Then
                 'check correct 1 & 3 dart avgs
                 dbl1Dart = intScore301 / (((intDartCount301 - 1) * 3) + intnmDarts)
@@ -250,7 +253,7 @@ Partial Public Class frm301
             End If
         End If
 
-        If (lblScore.Text <> "0") AndAlso (txtScore.Text <> String.Empty) Then
+        If (lblScore.Text <> "0") AndAlso (lblScore.Text <> "---") AndAlso (txtScore.Text <> String.Empty) Then
             If blSounds = True Then
                 Roep = Byte.Parse(txtScore.Text)
                 Dim tTest As New System.Threading.Thread(AddressOf Referee)
@@ -305,13 +308,17 @@ nodartpro:
 
                 intCancelValue = Integer.Parse(CStr(lstScore.Items(i - 2)))
 
-                lstScore.Items.Remove(lstScore.SelectedItem)
+                lstScore.Items.RemoveAt(i - 2)
 
                 lblScore.Text = (Integer.Parse(lblScore.Text) + intCancelValue).ToString
 
                 intScore301 -= intCancelValue
                 intDartCount301 -= 1
-                dbl1Dart = intScore301 / ((intDartCount301 * 3) + intnmDarts)
+                If (intDartCount301 * 3) + intnmDarts = 0 Then
+                    dbl1Dart = 0
+                Else
+                    dbl1Dart = intScore301 / ((intDartCount301 * 3) + intnmDarts)
+                End If
                 dbl3Dart = dbl1Dart * 3
                 txt1Dart.Text = Format(dbl1Dart, "Fixed")
                 txt3Dart.Text = Format(dbl3Dart, "Fixed")
