@@ -137,6 +137,8 @@ Partial Public Class frm301
                 ListView1.Items.Add("Double 18")
                 ListView1.Items(0).SubItems.Add("Triple 20")
                 ListView1.Items(0).SubItems.Add("Triple 20")
+                tiPreferred.Text = PreferredFinish(Integer.Parse(lblScore.Text))
+                tiPressure.Text = PressureFinish(Integer.Parse(lblScore.Text))
 
             ' This case also catches 0 and negative scores. No list is built.
             Case Is <= 60
