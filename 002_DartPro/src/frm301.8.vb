@@ -171,7 +171,7 @@ Partial Public Class frm301
                     ' Throw scores sit in table columns 4 to 23; an empty cell is a throw that was
                     ' never made and is skipped, not counted as zero.
                     For i = 4 To 23
-                        If Not rowSeries.Item(i) = "" Then
+                        If Not IsDBNull(rowSeries.Item(i)) AndAlso Not rowSeries.Item(i) = "" Then
                             score = Integer.Parse(rowSeries.Item(i))
                             ' Bands are checked from the top down, so each throw lands in exactly
                             ' one: 180, 140 to 179, 100 to 139, 60 to 99, below 60. b6080 holds
@@ -237,6 +237,7 @@ Partial Public Class frm301
 
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Data Analysis", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         ' Runs after the Try, so the chart is closed even when a bad row stops the loop part-way;
         ' points already written are kept.
@@ -390,21 +391,21 @@ Partial Public Class frm301
         ' Descending order puts the highest finishes first, so the list below shows the top ten.
         finishComparer.OrderOfSort = SortOrder.Descending
         Try
-            Array.Sort(values, finishComparer)
+            Array.Sort(values, 0, counter, finishComparer)
         Catch ex As Exception
         End Try
 
-        ' At most ten finishes are listed: with 11 or more games the first ten are taken,
-        ' otherwise every game is.
-        If (Records - 1) > 9 Then
+        ' At most ten finishes are listed: with 11 or more finishes the first ten are taken,
+        ' otherwise every one is.
+        If (counter - 1) > 9 Then
             For i = 0 To 9
                 Dim values_ As String() = CType(values.GetValue(i), String())
                 Dim lvItem As ListViewItem = New ListViewItem(values_(0))
                 lvItem.SubItems.Add(values_(1))
                 CT.frmAnalysis.lvFinishes.Items.Add(lvItem)
             Next
-        ElseIf Records <> 0 Then
-            For i = 0 To (Records - 1)
+        ElseIf counter <> 0 Then
+            For i = 0 To (counter - 1)
                 Dim values_ As String() = CType(values.GetValue(i), String())
                 Dim lvItem As ListViewItem = New ListViewItem(values_(0))
                 lvItem.SubItems.Add(values_(1))
@@ -415,6 +416,7 @@ Partial Public Class frm301
         Dim sum As Integer = 0
         Dim count As Integer = 0
         For Each values_() As String In values
+            If values_ Is Nothing Then Continue For
             sum += Integer.Parse(values_(1))
             count = count + 1
         Next
