@@ -89,6 +89,8 @@ Partial Public Class frm501
             ListView1.Items.Clear()
             epFinishes.Text = "One Possible Finish"
             ListView1.Items.Add("Double 18") : ListView1.Items(0).SubItems.Add("Triple 20") : ListView1.Items(0).SubItems.Add("Triple 20")
+            tiPreferred.Text = _public.PreferredFinish(Integer.Parse(lblScore.Text))
+            tiPressure.Text = _public.PressureFinish(Integer.Parse(lblScore.Text))
         ElseIf Integer.Parse(lblScore.Text) <= 60 Then
             ListView1.Items.Clear()
             epFinishes.Text = "You can figure it out!"
