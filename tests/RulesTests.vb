@@ -150,6 +150,12 @@ Public Class RulesTests
             Assert.Equal("181", game.lblScore.Text)
             Assert.Equal("", game.txt100.Text) : Assert.Equal("", game.txt9DartAvg.Text)
             Assert.Equal("160.00", game.txt3Dart.Text)
+            ' Cancel takes back the last visit, not an earlier one of the same score, and with no
+            ' visit left the averages read 0.
+            game.txtScore.Text = "180" : Click(game.btnSubmit) : Click(game.btnCancel)
+            Assert.Equal({180, 140}, game.lstScore.Items.Cast(Of Object).Select(Function(s) Integer.Parse(CStr(s))).ToArray())
+            Click(game.btnCancel) : Click(game.btnCancel)
+            Assert.Equal("0.00", game.txt1Dart.Text)
         End Using
         intScore501 = 0 : intDartCount501 = 0
     End Sub

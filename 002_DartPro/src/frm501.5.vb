@@ -64,10 +64,13 @@ Partial Public Class frm501
                 Dim t3 As System.IO.TextReader
                 'read the XML layout file into a string variable
                 t3 = New System.IO.StreamReader(strAppPath & "\Data\VDock501.xml")
-                strReadLayout = t3.ReadToEnd()
+                Try
+                    strReadLayout = t3.ReadToEnd()
+                Finally
+                    t3.Close()
+                End Try
                 'apply the layout from the XML file
                 SandDockManager1.SetLayout(strReadLayout)
-                t3.Close()
             End If
         Catch ex As Exception
             SandDockManager1.SetLayout(CStr(LayoutData))
@@ -170,10 +173,10 @@ Partial Public Class frm501
             dlgUit.txt180Uit.Text = txt180.Text
             dlgUit.txt1DartUit.Text = Format(dbl1Dart, "Fixed")
             dlgUit.txt3DartUit.Text = Format(dbl3Dart, "Fixed")
-            dlgUit.ShowDialog()
             dlgUit.nmDarts.InterceptArrowKeys = True
-            dlgUit.nmDarts.Focus()
+            dlgUit.ActiveControl = dlgUit.nmDarts
             dlgUit.AcceptButton = dlgUit.btnOK
+            dlgUit.ShowDialog()
             If dlgUit.DialogResult = DialogResult.OK Then
                 ' After the checkout, the final visit counts intnmDarts darts instead of three.
                 ' For example, 501 in 7 visits finished with the second dart gives 501 / (6 * 3 +
@@ -203,7 +206,7 @@ Partial Public Class frm501
         End If
         ' When nothing is left, or no score was entered, the score is not called and the entry box
         ' is not cleared here.
-        If lblScore.Text <> "0" AndAlso txtScore.Text <> String.Empty Then
+        If lblScore.Text <> "0" AndAlso lblScore.Text <> "---" AndAlso txtScore.Text <> String.Empty Then
             If blSounds = True Then
                 Roep = Byte.Parse(txtScore.Text)
                 Dim MySoundThread3 As New Thread(AddressOf Referee)
@@ -248,11 +251,15 @@ CalculateFinishes:
             Else
                 lstScore.SetSelected(i - 2, True)
                 intCancelValue = Integer.Parse(lstScore.Items(i - 2))
-                lstScore.Items.Remove(lstScore.SelectedItem)
+                lstScore.Items.RemoveAt(i - 2)
                 lblScore.Text = (Integer.Parse(lblScore.Text) + intCancelValue).ToString
                 intScore501 = intScore501 - intCancelValue
                 intDartCount501 = intDartCount501 - 1
-                dbl1Dart = intScore501 / ((intDartCount501 * 3) + intnmDarts)
+                If (intDartCount501 * 3) + intnmDarts = 0 Then
+                    dbl1Dart = 0
+                Else
+                    dbl1Dart = intScore501 / ((intDartCount501 * 3) + intnmDarts)
+                End If
                 dbl3Dart = dbl1Dart * 3
                 txt1Dart.Text = Format(dbl1Dart, "Fixed")
                 txt3Dart.Text = Format(dbl3Dart, "Fixed")
