@@ -8,6 +8,7 @@ Module ListViewExport
 
     Public Sub ExportListViewToHTML(ByVal lv As ListView, ByVal Title As String)
         Cursor.Current = Cursors.WaitCursor
+        Dim SW As StreamWriter = Nothing
         Try
             Dim dialog As New SaveFileDialog
             dialog.DefaultExt = "html"
@@ -15,7 +16,7 @@ Module ListViewExport
             dialog.Title = "Save database to HTML"
             dialog.RestoreDirectory = True
             If dialog.ShowDialog() = DialogResult.OK Then
-                Dim SW As New StreamWriter(dialog.FileName, False)
+                SW = New StreamWriter(dialog.FileName, False)
                 SW.Write("<html><head><title>Database</title></head><body>")
                 SW.Write("<div align='center'><h1>" & Title & "<br></h1></div>")
                 SW.Write("<table width='90%' border='0' align='center' cellpadding='1' cellspacing='0' bgcolor='#AFB5BD'>")
@@ -38,12 +39,15 @@ Module ListViewExport
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML." _
                             , "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If SW IsNot Nothing Then SW.Close()
         End Try
         Cursor.Current = Cursors.Default
     End Sub
 
     Public Sub ExportListViewToExcel(ByVal lv As ListView)
         Cursor.Current = Cursors.WaitCursor
+        Dim SW As StreamWriter = Nothing
         Try
             Dim Dialog As New SaveFileDialog
             Dialog.DefaultExt = "csv"
@@ -51,7 +55,7 @@ Module ListViewExport
             Dialog.Title = "Save database to Excel"
             Dialog.RestoreDirectory = True
             If Dialog.ShowDialog() = DialogResult.OK Then
-                Dim SW As New StreamWriter(Dialog.FileName, False)
+                SW = New StreamWriter(Dialog.FileName, False)
                 Dim ExcelStrings As String = ""
                 For Each Column As ColumnHeader In lv.Columns
                     ExcelStrings &= Column.Text & ","
@@ -69,6 +73,8 @@ Module ListViewExport
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel." _
                             , "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If SW IsNot Nothing Then SW.Close()
         End Try
         Cursor.Current = Cursors.Default
     End Sub

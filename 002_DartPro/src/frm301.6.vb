@@ -235,6 +235,7 @@ Partial Public Class frm301
         'Set cursor
         Me.Cursor = Cursors.WaitCursor
 
+        Dim sw As StreamWriter = Nothing
         'Exception handling
         Try
 
@@ -253,7 +254,7 @@ Partial Public Class frm301
                 'Create new file stream and stream
                 Dim fs As New FileStream(einstein.FileName, FileMode.Create)
                 ' FileMode.Create overwrites an existing file. Closing sw also closes fs.
-                Dim sw As New StreamWriter(fs)
+                sw = New StreamWriter(fs)
 
                 'Write to stream
                 sw.Write("<html>")
@@ -308,6 +309,8 @@ Partial Public Class frm301
             'Catch statement
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If sw IsNot Nothing Then sw.Close()
         End Try
 
         'Restore cursor
@@ -322,6 +325,7 @@ Partial Public Class frm301
     Public Sub ExportToExcel()
         'Set cursor
         Me.Cursor = Cursors.WaitCursor
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
             'Declare variables
             Dim i As Integer = 0
@@ -340,7 +344,7 @@ Partial Public Class frm301
 
             If einstein.ShowDialog = DialogResult.OK Then
                 'Create new file stream and stream
-                Dim objWriter As New System.IO.StreamWriter(einstein.FileName, False)
+                objWriter = New System.IO.StreamWriter(einstein.FileName, False)
                 'Write to stream
                 Dim ch As ColumnHeader
                 For Each ch In lvDatabase.Columns
@@ -372,6 +376,8 @@ Partial Public Class frm301
             'Catch statement
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If objWriter IsNot Nothing Then objWriter.Close()
         End Try
 
         'Restore cursor

@@ -74,6 +74,9 @@ Partial Public Class frm501
 
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If objWriter IsNot Nothing Then objWriter.Close()
+            If objFile IsNot Nothing Then objFile.Close()
         End Try
         ' The cursor is reset after the Try block, so it comes back whether the export succeeds,
         ' fails or is cancelled.
@@ -120,7 +123,6 @@ Partial Public Class frm501
                 'Write string to file sub and comma separate, add carriage return/line feed at end
                 '============================================================================================================
 
-                strColumns = strColumns & vbCrLf
                 ' strColumns starts as Nothing. In VB, concatenating Nothing gives an empty
                 ' string, so the first header is written without a leading separator.
                 objWriter.WriteLine(strColumns.TrimEnd(","))
@@ -151,6 +153,8 @@ Partial Public Class frm501
             End If
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If objWriter IsNot Nothing Then objWriter.Close()
         End Try
         Me.Cursor = Cursors.Default
     End Sub

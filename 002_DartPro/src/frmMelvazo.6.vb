@@ -444,6 +444,7 @@ Partial Public Class frmMelvazo
         ' The cursor is restored after the Try block, so an export error still returns it to the
         ' default.
         Me.Cursor = Cursors.WaitCursor
+        Dim w As System.IO.StreamWriter = Nothing
         Try
             Dim sdFile As SaveFileDialog = New SaveFileDialog()
             sdFile.DefaultExt = "html"
@@ -452,7 +453,7 @@ Partial Public Class frmMelvazo
             sdFile.RestoreDirectory = True
             If (sdFile.ShowDialog() = DialogResult.OK) Then
                 Dim fs As New System.IO.FileStream(sdFile.FileName, System.IO.FileMode.Create)
-                Dim w As New System.IO.StreamWriter(fs)
+                w = New System.IO.StreamWriter(fs)
                 w.Write("<html>")
                 w.Write("<head>")
                 w.Write("<title>Database</title>")
@@ -498,6 +499,8 @@ Partial Public Class frmMelvazo
             End If
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If w IsNot Nothing Then w.Close()
         End Try
 
         Me.Cursor = Cursors.Default
@@ -506,6 +509,7 @@ Partial Public Class frmMelvazo
     ' Export Database to Excel
     Public Sub ExportToExcel()
         Me.Cursor = Cursors.WaitCursor
+        Dim SWs As StreamWriter = Nothing
         Try
             Dim counter As Integer = 0
             Dim sLine As String
@@ -516,14 +520,13 @@ Partial Public Class frmMelvazo
             sdFile.Title = "Save database to Excel"
             sdFile.RestoreDirectory = True
             If sdFile.ShowDialog() = DialogResult.OK Then
-                Dim SWs As StreamWriter = New StreamWriter(sdFile.FileName, False)
+                SWs = New StreamWriter(sdFile.FileName, False)
                 Dim chcolhead As ColumnHeader
                 For Each chcolhead In lvData.Columns
                     If chcolhead.Text <> "ID" Then
                         sLine = sLine & chcolhead.Text & ","
                     End If
                 Next chcolhead
-                sLine = sLine & vbCrLf
                 SWs.WriteLine(sLine.TrimEnd(","c))
 
                 Dim lvItem As ListViewItem
@@ -542,6 +545,8 @@ Partial Public Class frmMelvazo
             End If
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If SWs IsNot Nothing Then SWs.Close()
         End Try
         Me.Cursor = Cursors.Default
     End Sub
