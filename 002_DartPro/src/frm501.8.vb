@@ -328,7 +328,7 @@ Partial Public Class frm501
                     ' Columns 4 to 23 hold up to twenty throw scores per row. Empty cells are
                     ' skipped and do not count toward the percentages.
                     For i = 4 To 23
-                        If Not dr.Item(i) = "" Then
+                        If Not IsDBNull(dr.Item(i)) AndAlso Not dr.Item(i) = "" Then
                             'check scores
                             Select Case Integer.Parse(dr.Item(i))
                                 Case Is = 180
@@ -392,6 +392,7 @@ Partial Public Class frm501
                 End If
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Data Analysis", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         CT.frmDataAnalysis.Chart.CloseData(COD.Values)
