@@ -25,7 +25,7 @@ Public Class frmAbout
     ''' here.
     ''' </summary>
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Link.Links(0).LinkData = "feeds@app.example"
+        Me.Link.Links(0).LinkData = "mailto:feeds@app.example"
         Me.Link.Links.Add(0, 16, "mailto:mail@app.example")
         Me.lblTim.Links(0).LinkData = "http://www.components.example/net/"
     End Sub
