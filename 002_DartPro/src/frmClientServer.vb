@@ -176,10 +176,14 @@ Public Class frmClientServer
         lblConnect.Text = "Connect to a known IP by filling in the address in the IP box." & vbCrLf & "If you want to connect to someone through the DartPro website, click on the 'Who's online' link.You'll be taken to the DartPro website, where you can pick any available player, click on the name, and the Connection String will be automatically filled in. You can offcourse manually Copy the Connection String and Paste it in yourself if your browser doesn't allow Clipboard operations." & vbCrLf & "If DartPro can decrypt the connectionstring you can click Next"
     End Sub
 
+    Private Function IsDigitKey(ByVal k As Keys) As Boolean
+        Return (k >= Keys.D0 AndAlso k <= Keys.D9) OrElse (k >= Keys.NumPad0 AndAlso k <= Keys.NumPad9)
+    End Function
+
     Private Sub txtIP1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIP1.KeyUp
         ' Runs once the third digit is in (MaxLength is 3). It then range-checks the octet and
         ' moves focus to the next box.
-        If txtIP1.Text.Length = 3 Then
+        If txtIP1.Text.Length = 3 AndAlso IsDigitKey(e.KeyCode) Then
             ' First octets above 223 are rejected, which excludes the multicast and reserved
             ' ranges (224 to 255).
             If Integer.Parse(txtIP1.Text) > 223 Then
@@ -191,7 +195,7 @@ Public Class frmClientServer
         End If
     End Sub
     Private Sub txtIP2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIP2.KeyUp
-        If txtIP2.Text.Length = 3 Then
+        If txtIP2.Text.Length = 3 AndAlso IsDigitKey(e.KeyCode) Then
             If Integer.Parse(txtIP2.Text) > 255 Then
                 MessageBox.Show(txtIP2.Text & " is not a valid entry. Please specify a value between 1 and 255.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtIP2.Text = ""
@@ -201,7 +205,7 @@ Public Class frmClientServer
         End If
     End Sub
     Private Sub txtIP3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIP3.KeyUp
-        If txtIP3.Text.Length = 3 Then
+        If txtIP3.Text.Length = 3 AndAlso IsDigitKey(e.KeyCode) Then
             If Integer.Parse(txtIP3.Text) > 255 Then
                 MessageBox.Show(txtIP3.Text & " is not a valid entry. Please specify a value between 1 and 255.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtIP3.Text = ""
@@ -236,7 +240,11 @@ Public Class frmClientServer
             Dim strTmp As String = CType(iData.GetData(DataFormats.Text), String)
             If strTmp.StartsWith("@Dart#") Then
                 txtEncrypted.Text = strTmp.Remove(0, 6)
-                lblValid.Text = "Valid encrypted IP address found on the clipboard. Click Next to connect and play a game!"
+                Try
+                    DecodeIP(txtEncrypted.Text)
+                    lblValid.Text = "Valid encrypted IP address found on the clipboard. Click Next to connect and play a game!"
+                Catch ex As Exception
+                End Try
             End If
         End If
         ' In plain mode Next is allowed only while all four octet boxes hold text. A nonzero
@@ -271,7 +279,16 @@ Public Class frmClientServer
     End Sub
 
     Private Sub rbPlain_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbPlain.CheckedChanged
-        wClientChosen.AllowMoveNext = Not txtIP1.Text = "" And Not txtIP2.Text = "" And Not txtIP3.Text = "" And Not txtIP4.Text = ""
+        If rbPlain.Checked Then
+            wClientChosen.AllowMoveNext = Not txtIP1.Text = "" And Not txtIP2.Text = "" And Not txtIP3.Text = "" And Not txtIP4.Text = ""
+        Else
+            Try
+                HOST_SERVER = DecodeIP(txtEncrypted.Text)
+                wClientChosen.AllowMoveNext = True
+            Catch ex As Exception
+                wClientChosen.AllowMoveNext = False
+            End Try
+        End If
     End Sub
 
     ''' <summary>
@@ -314,6 +331,10 @@ Public Class frmClientServer
             wServerChosen.NextPage = FinishPage
             FinishPage.PreviousPage = wServerChosen
         End If
+    End Sub
+
+    Private Sub wChooseTeam_BeforeMoveNext(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wChooseTeam.BeforeMoveNext
+        FinishPage.PreviousPage = wChooseTeam
     End Sub
 
     ''' <summary>
@@ -458,6 +479,7 @@ Public Class frmClientServer
                     lblTeamOK.Text = "Teamname or password incorrect. Try again."
                 End If
             Catch ex As Exception
+                MessageBox.Show("The team credentials could not be checked: " & ex.Message, "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         End If
     End Sub
