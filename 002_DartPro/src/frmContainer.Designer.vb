@@ -577,7 +577,7 @@ Partial Class frmContainer
         'btnTargetPractice
         '
         Me.btnTargetPractice.BuddyMenu = Me.mnuTargetPractice
-        Me.btnTargetPractice.ImageIndex = 32
+        Me.btnTargetPractice.ImageIndex = 34
         Me.btnTargetPractice.Importance = TD.SandBar.ToolbarItemBase.ToolBarItemImportance.Low
         Me.btnTargetPractice.Text = "Target Practice"
         Me.btnTargetPractice.ToolTipText = "Practice A Specific Target On The Board"
