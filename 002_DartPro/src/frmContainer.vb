@@ -394,16 +394,26 @@ Public Class frmContainer
         Dim c_kintResult As Int32
         Dim gamers1 As New GamersService.Gamers()
         c_kintResult = -1
-        c_kintResult = gamers1.Aanmelden(myName, GetAvg(), strTeam, strTeamPass, strOpponent, False, Application.ProductVersion.ToString(), "YOUR_SERVICE_KEY", GetNumberGames())
-        gamers1.Dispose()
+        Try
+            c_kintResult = gamers1.Aanmelden(myName, GetAvg(), strTeam, strTeamPass, strOpponent, False, Application.ProductVersion.ToString(), "YOUR_SERVICE_KEY", GetNumberGames())
+        Catch ex As Exception
+            Return
+        Finally
+            gamers1.Dispose()
+        End Try
         If c_kintResult = 1 Then
             If Not CT.frm1on1Remote Is Nothing Then
-                CT.frm1on1Remote.txtChat.AppendText("Succesfully registered your server online" & vbCrLf)
+                Me.Invoke(New MethodInvoker(AddressOf ReportLoginSuccess))
             End If
 
         Else
             dlFailure = New FailureDelegate(AddressOf HandleLoginFailure)
             Me.Invoke(dlFailure, New Object() {c_kintResult})
+        End If
+    End Sub
+    Private Sub ReportLoginSuccess()
+        If Not CT.frm1on1Remote Is Nothing Then
+            CT.frm1on1Remote.txtChat.AppendText("Succesfully registered your server online" & vbCrLf)
         End If
     End Sub
     Public Sub HandleLoginFailure(ByVal FoutCode As Integer)
@@ -1021,6 +1031,7 @@ Public Class frmContainer
     End Sub
 
     Private Sub mnuSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSave.Activate
+        If ActiveMdiChild Is Nothing Then Exit Sub
         Dim frm301a As DartPro.frm301
         Dim frm501a As DartPro.frm501
         Dim frmStamina1 As DartPro.frmStamina
@@ -1080,6 +1091,7 @@ Public Class frmContainer
     End Sub
 
     Private Sub mnuDelete_Activate(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDelete.Activate
+        If ActiveMdiChild Is Nothing Then Exit Sub
 
         Dim frm301a As DartPro.frm301
         Dim frm501a As DartPro.frm501
