@@ -368,6 +368,7 @@ Partial Public Class frmCricketL
             Me.AcceptButton = btnSubmit
             btnSubmit.Focus()
         End If
+        frm.Dispose()
 
     End Sub
 
