@@ -208,26 +208,30 @@ Public Class GameTests
                     WaitFor(Function() game.lvDatabase.ListViewItemSorter IsNot Nothing)
                     game.dcDatabase.LayoutSystem.Collapsed = False
                     Dim before As List(Of String) = Rows(game.lvDatabase)
-                    WhenDialog(Sub(f)
-                                   Dim players As frmCricketPlayers = CType(f, frmCricketPlayers)
-                                   players.txtPlayer1.Text = "Ann" : players.txtPlayer2.Text = "Zoltan"
-                                   players.rbPlayer1.Checked = True : players.cboLegs.Text = "1"
-                                   players.btnOK.PerformClick()
-                               End Sub)
+                    Dim answerPlayers As Action(Of Form) = Sub(f)
+                                                              Dim players As frmCricketPlayers = CType(f, frmCricketPlayers)
+                                                              players.txtPlayer1.Text = "Ann" : players.txtPlayer2.Text = "Zoltan"
+                                                              players.rbPlayer1.Checked = True : players.cboLegs.Text = "1"
+                                                              players.btnOK.PerformClick()
+                                                          End Sub
+                    WhenDialog(answerPlayers)
                     game.btnNewGame.PerformClick()
                     ' Cancel, hidden until now, stands under the Hits lists where New Game stood.
                     Assert.Equal(game.btnNewGame.Left, game.btnCancel.Left)
                     ' Ann closes 20 to 15 in two rounds of nine marks and the bull in the third;
                     ' Zoltan misses twice.
                     Dim numbers()() As Button = {New Button() {game.btn201, game.btn191, game.btn181}, New Button() {game.btn171, game.btn161, game.btn151}, New Button() {game.btnB1}}
-                    For Each round As Button() In numbers
-                        For Each b As Button In round
-                            For k As Integer = 1 To 3 : b.PerformClick() : Next
-                        Next
-                        If round.Length = 1 Then WhenDialog(Sub(f) CType(f, frmThrows).btnOK.PerformClick()) ' three darts
-                        game.btnSubmit.PerformClick()
-                        If round.Length > 1 Then game.btnSubmit.PerformClick()
-                    Next
+                    Dim playMatch As Action(Of Action(Of Form)) = Sub(answerThrows)
+                                                                      For Each round As Button() In numbers
+                                                                          For Each b As Button In round
+                                                                              For k As Integer = 1 To 3 : b.PerformClick() : Next
+                                                                          Next
+                                                                          If round.Length = 1 Then WhenDialog(answerThrows)
+                                                                          game.btnSubmit.PerformClick()
+                                                                          If round.Length > 1 Then game.btnSubmit.PerformClick()
+                                                                      Next
+                                                                  End Sub
+                    playMatch(Sub(f) CType(f, frmThrows).btnOK.PerformClick()) ' three darts
                     game.btnSave.PerformClick()
                     Dim item As ListViewItem = NewItem(game.lvDatabase, before)
                     Assert.Equal({"Ann", "Ann", "7.00", "Zoltan", "0.00", "1"}, (From k In {2, 3, 4, 6, 7, 9} Select item.SubItems(k).Text).ToArray())
@@ -243,6 +247,12 @@ Public Class GameTests
                     Assert.Equal(before.Count, game.lvDatabase.Items.Count)
                     game.DsLCricket1.Clear() : game.OleDbDataAdapter1.Fill(game.DsLCricket1)
                     Assert.Equal(before.Count, game.DsLCricket1.tblCricket.Rows.Count)
+                    ' Closing the deciding leg's MPR update unanswered still ends the match.
+                    WhenDialog(answerPlayers)
+                    game.btnNewGame.PerformClick()
+                    playMatch(Sub(f) f.Close())
+                    Assert.Equal("Congratulations Ann!", game.lblPlaying.Text)
+                    game.btnDiscard.PerformClick()
                 End Sub)
         Close()
     End Sub

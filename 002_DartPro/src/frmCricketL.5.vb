@@ -78,8 +78,8 @@ Public Sub RestoreUserSettings()
             Dim strXML As String
             txtreader = New StreamReader(Me.strAppPath & "\Data\VDockCricketLocal.xml")
             strXML = txtreader.ReadToEnd
-            Me.SandDockManager1.SetLayout(strXML)
             txtreader.Close()
+            Me.SandDockManager1.SetLayout(strXML)
         Else
             ' With no saved layout, the database panel starts collapsed.
             dcDatabase.LayoutSystem.Collapsed = True
@@ -125,7 +125,8 @@ Public Sub LoadDataBases()
     ' rest of code will run in this thread and allow for update
     Dim iLayout As IAsyncResult
     ' RestoreDatabaseColumns touches the list view, so Invoke runs it on the UI thread and waits
-    ' for it to finish. The rest of this method runs on the background thread started in Load.
+    ' for it to finish. The rest of this method runs on the UI thread too, through the BeginInvoke
+    ' in Load.
     Me.dlRestoreDatabase = AddressOf RestoreDatabaseColumns
     iLayout = Me.Invoke(Me.dlRestoreDatabase) ' invokes the restore databasecolumns method
 
@@ -222,7 +223,8 @@ Public Sub Submit1()
             frmget.Text = "MPR Update"
             frmget.ShowDialog(Me)
 
-            ' The winner and the save buttons are set only when the dialog returns OK.
+            ' The stats are updated only when the dialog returns OK. The winner and the save
+            ' buttons are set either way.
             If frmget.DialogResult = DialogResult.OK Then
                 Me.intThrows1 = Me.intThrows1 + frmget.nmDarts.Value
                 Me.intThrowsPerLeg1 = Me.intThrowsPerLeg1 + frmget.nmDarts.Value
@@ -266,13 +268,14 @@ Public Sub Submit1()
                     End If
                 End If
 
-                ' set who won the game....in this case individual 1
-                Me.strWinner = lblPlayer1.Text
-
-                ' disable any other buttons
-                Me.SetSaveButtons()
-                Exit Sub
             End If
+
+            ' set who won the game....in this case individual 1
+            Me.strWinner = lblPlayer1.Text
+
+            ' disable any other buttons
+            Me.SetSaveButtons()
+            Exit Sub
         Else
             ' leg is over, update the stats
             Me.intLegsPlayed = Me.intLegsPlayed + 1
@@ -407,13 +410,14 @@ Public Sub Submit2()
                     End If
                 End If
 
-                ' set who won the game....in this case individual 2
-                Me.strWinner = lblPlayer2.Text
-
-                ' disable any other buttons
-                Me.SetSaveButtons()
-                Exit Sub
             End If
+
+            ' set who won the game....in this case individual 2
+            Me.strWinner = lblPlayer2.Text
+
+            ' disable any other buttons
+            Me.SetSaveButtons()
+            Exit Sub
         Else
             ' leg is over, update the stats
             Me.intLegsPlayed = Me.intLegsPlayed + 1
@@ -545,7 +549,11 @@ Public Sub Save()
     'So, this handler creates lvDatabase.tag (the identity value of the record) for the new record just created...to be used when selecting
     'a database item...this value will be connected to the selected record in the database.
     AddHandler OleDbDataAdapter1.RowUpdated, AddressOf HandleRowUpdated
-    Me.OleDbDataAdapter1.Update(Me.DsLCricket1)
+    Try
+        Me.OleDbDataAdapter1.Update(Me.DsLCricket1)
+    Finally
+        RemoveHandler OleDbDataAdapter1.RowUpdated, AddressOf HandleRowUpdated
+    End Try
 
 
     ' set listview data by adding new data, doing it manually instead of refreshing the table
