@@ -300,13 +300,17 @@ Partial Public Class frmCricketL
     ''' Only changes the image. The caller must keep the mark count in the first box's Tag in step.
     ''' </summary>
     Sub DisplayVinkie(ByVal pb As PictureBox)
+        Dim oldImage As Image = pb.BackgroundImage
         pb.BackgroundImage = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim BMP As New Bitmap(GetType(frmCricket).Assembly.GetManifestResourceStream("DartPro.vinkiel.jpg"))
         pb.BackgroundImage = BMP
     End Sub
 
     Sub DisplayUnVinkie(ByVal pb As PictureBox)
+        Dim oldImage As Image = pb.BackgroundImage
         pb.BackgroundImage = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim BMP As New Bitmap(GetType(frmCricket).Assembly.GetManifestResourceStream("DartPro.unvinkiel.jpg"))
         pb.BackgroundImage = BMP
     End Sub
