@@ -139,8 +139,9 @@ Public Class frmDataAnalysis
                         intChartNumber = CInt(frmPracticeChartIni.cboNumbers.Text)
                         intChartPart = ReDivision(frmPracticeChartIni.cboPart.Text)
                         strChartUnit = frmPracticeChartIni.cboSpan.Text
-                        frmPracticeChartIni.cboSpan.Text = cboSpan.Text
+                        cboSpan.Text = frmPracticeChartIni.cboSpan.Text
                     End If
+                    frmPracticeChartIni.Dispose()
 
                     If blMPRChart Then
                         CT.frmTargetPractice.DrawGraph(TmpStart, TmpEnd, strChartUnit, intChartNumber, 0)
