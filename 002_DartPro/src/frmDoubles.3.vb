@@ -51,10 +51,11 @@ Partial Public Class frmDoubles
         vLayout = SandDockManager1.GetLayout
         Try
             If System.IO.File.Exists(strAppPath & "\Data\VDockRTWDoubles.xml") Then
-                Dim tr As System.IO.TextReader = New System.IO.StreamReader(strAppPath & "\Data\VDockRTWDoubles.xml")
-                Dim serializedLayout As String = tr.ReadToEnd()
-                SandDockManager1.SetLayout(serializedLayout)
-                tr.Close()
+                Using tr As System.IO.TextReader = New System.IO.StreamReader(strAppPath & "\Data\VDockRTWDoubles.xml")
+                    Dim serializedLayout As String = tr.ReadToEnd()
+                    SandDockManager1.SetLayout(serializedLayout)
+                    tr.Close()
+                End Using
             Else
                 dcDataBase.LayoutSystem.Collapsed = True
                 dcMonthly.LayoutSystem.Collapsed = True
@@ -373,9 +374,10 @@ Partial Public Class frmDoubles
     ''' </summary>
     Public Sub ExportToExcel()
         Me.Cursor = Cursors.WaitCursor
+        Dim w As System.IO.StreamWriter = Nothing
         Try
             Dim intX As Integer = 0
-            Dim strHeader As String, w As System.IO.StreamWriter
+            Dim strHeader As String
 
             Dim SaveFileDialog As New SaveFileDialog
             With SaveFileDialog
@@ -392,7 +394,6 @@ Partial Public Class frmDoubles
                     ' column.
                     If ch.Text <> "ID" Then strHeader &= ch.Text & ","
                 Next
-                strHeader &= vbNewLine
                 w.WriteLine(strHeader.TrimEnd(","))
                 For Each objlItem As ListViewItem In lvDataBase.Items
                     strHeader = ""
@@ -412,6 +413,7 @@ Partial Public Class frmDoubles
                 w.Close()
             End If
         Catch intException As Exception
+            If w IsNot Nothing Then w.Close()
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         ' Runs after both success and a caught error, so the wait cursor never stays on.

@@ -6,6 +6,7 @@ Partial Public Class frmDoubles
 
     Public Sub ExportToHTML()
         Me.Cursor = Cursors.WaitCursor
+        Dim objWS As StreamWriter = Nothing
         Try
             Dim objSaveDlg As New SaveFileDialog()
             objSaveDlg.DefaultExt = "html"
@@ -15,7 +16,7 @@ Partial Public Class frmDoubles
 
             If objSaveDlg.ShowDialog() = DialogResult.OK Then
                 Dim objFS As New FileStream(objSaveDlg.FileName, FileMode.Create)
-                Dim objWS As New StreamWriter(objFS)
+                objWS = New StreamWriter(objFS)
 
                 objWS.Write("<html>")
                 objWS.Write("<head>")
@@ -80,6 +81,8 @@ Partial Public Class frmDoubles
 
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML.", "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If objWS IsNot Nothing Then objWS.Close()
         End Try
 
         ' Runs after both success and the swallowed error, so the wait cursor never stays on.
