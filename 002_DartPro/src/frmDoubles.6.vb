@@ -273,6 +273,7 @@ Partial Public Class frmDoubles
 						Me.Refresh()
 						picBull.Refresh()
 					End If
+					frm.Dispose()
 				Else
 
 					' The click already lies in rCurrentRegion, so the branch for the current
@@ -606,7 +607,11 @@ Partial Public Class frmDoubles
 
 				' intScored counts the doubles hit, so the target becomes the next double and
 				' GetCurrentRegion(intScored) returns its region.
-				lblDouble.Text = "Double " + (intScored + 1).ToString
+				If intScored = 20 Then
+					lblDouble.Text = "Double Bull"
+				Else
+					lblDouble.Text = "Double " + (intScored + 1).ToString
+				End If
 				rCurrentRegion = Me.GetCurrentRegion(intScored)
 
 				picBullPre.Refresh()
@@ -624,6 +629,13 @@ Partial Public Class frmDoubles
 				intHitPerRound -= 1
 				intThreeDarts -= 1
 			End If
+
+			For i As Integer = aDoubles.Length - 1 To 0 Step -1
+				If aDoubles.GetValue(i) <> 0 Then
+					aDoubles.SetValue(0, i)
+					Exit For
+				End If
+			Next
 
 			If intThrows > 0 Then
 				dblPercentage = intScored / intThrows
