@@ -239,7 +239,8 @@ Partial Public Class frmDoubles
             CT.frmDataAnalysis.Chart.CloseData(COD.Values)
 
         Catch ex As Exception
-
+            CT.frmDataAnalysis.Chart.CloseData(COD.Values)
+            MessageBox.Show(ex.Message, "Chart", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -405,7 +406,8 @@ Partial Public Class frmDoubles
             CT.frmDataAnalysis.Chart.CloseData(COD.Values)
 
         Catch ex As Exception
-
+            CT.frmDataAnalysis.Chart.CloseData(COD.Values)
+            MessageBox.Show(ex.Message, "Chart", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -427,6 +429,7 @@ Partial Public Class frmDoubles
         ' The chart form is shown modally with this form as its owner, so this form waits until
         ' the chart window closes.
         myChart.ShowDialog(Me)
+        myChart.Dispose()
     End Sub
 
 #End Region
