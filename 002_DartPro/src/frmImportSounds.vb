@@ -45,8 +45,8 @@ Partial Public Class frmImportSounds
 
         'Count files with valid numbered names in the new filelist
         For Each f As FileInfo In di.GetFiles
-            ' The extension check is case-sensitive, so 001.WAV is neither counted nor copied.
-            If f.Extension = ".wav" Then
+            ' The extension check ignores case, so 001.WAV is counted and copied like 001.wav.
+            If String.Equals(f.Extension, ".wav", StringComparison.OrdinalIgnoreCase) Then
                 Dim NumberPart As String = System.IO.Path.GetFileNameWithoutExtension(f.FullName)
                 'Check for numeric name
                 NumericValue = -1
@@ -114,7 +114,7 @@ Partial Public Class frmImportSounds
         'count wav files
         Dim totalFiles As Integer = 0
         For Each f As FileInfo In di3.GetFiles
-            If f.Extension = ".wav" Then
+            If String.Equals(f.Extension, ".wav", StringComparison.OrdinalIgnoreCase) Then
                 totalFiles = totalFiles + 1
             End If
         Next
@@ -127,7 +127,7 @@ Partial Public Class frmImportSounds
 
         'Copy files
         For Each f As FileInfo In di3.GetFiles
-            If f.Extension = ".wav" Then
+            If String.Equals(f.Extension, ".wav", StringComparison.OrdinalIgnoreCase) Then
                 'extract numeric part
                 ValidNumberedName = System.IO.Path.GetFileNameWithoutExtension(f.FullName)
                 'Check for numeric name
