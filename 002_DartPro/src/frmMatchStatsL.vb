@@ -20,6 +20,7 @@ Partial Public Class frmCricketL
     Public Sub ExportToHTML()
 
         Me.Cursor = Cursors.WaitCursor
+        Dim SW As StreamWriter = Nothing
         Try
             Dim dialog As New SaveFileDialog
             dialog.DefaultExt = "html"
@@ -29,7 +30,7 @@ Partial Public Class frmCricketL
             If dialog.ShowDialog() = DialogResult.OK Then
                 ' FileMode.Create overwrites an existing file at this path.
                 Dim fs As New FileStream(dialog.FileName, FileMode.Create)
-                Dim SW As New StreamWriter(fs)
+                SW = New StreamWriter(fs)
 
                 SW.Write("<html>")
                 SW.Write("<head>")
@@ -71,6 +72,8 @@ Partial Public Class frmCricketL
             ' Every failure, including an unwritable path, ends in this one message.
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to HTML." _
                             , "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If SW IsNot Nothing Then SW.Close()
         End Try
         ' Set after the Try block, so the cursor is restored whether the export succeeded, failed
         ' or was cancelled.
@@ -83,6 +86,7 @@ Partial Public Class frmCricketL
     Public Sub ExportToExcel()
 
         Me.Cursor = Cursors.WaitCursor
+        Dim SW As StreamWriter = Nothing
         Try
             Dim i As Integer = 0
             Dim Dialog As New SaveFileDialog
@@ -95,13 +99,12 @@ Partial Public Class frmCricketL
             Dialog.RestoreDirectory = True
             If Dialog.ShowDialog() = DialogResult.OK Then
                 ' False overwrites rather than appends to an existing file.
-                Dim SW As New StreamWriter(Dialog.FileName, False)
+                SW = New StreamWriter(Dialog.FileName, False)
 
                 For Each Column As ColumnHeader In lvDatabase.Columns
                     ExcelStrings = ExcelStrings & Column.Text & ","
                 Next
 
-                ExcelStrings &= vbNewLine
                 SW.WriteLine( _
                     ExcelStrings.TrimEnd( _
                         CChar(","))) 'Remove last comma
@@ -122,6 +125,8 @@ Partial Public Class frmCricketL
         Catch ex As Exception
             MessageBox.Show("Sorry, but due to an unknown error DartPro could not export your Database to Excel." _
                             , "DartPro Information", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If SW IsNot Nothing Then SW.Close()
         End Try
         Me.Cursor = Cursors.Default
     End Sub
