@@ -53,14 +53,14 @@ Partial Public Class frmMelvazo
         Try
             If System.IO.File.Exists(strAppPath & "\Data\VDockMelvazo.xml") Then
 
-                Dim TextReaderLayout As System.IO.TextReader = New System.IO.StreamReader(strAppPath & "\Data\VDockMelvazo.xml")
+                Using TextReaderLayout As System.IO.TextReader = New System.IO.StreamReader(strAppPath & "\Data\VDockMelvazo.xml")
                 Dim VerboseLayout As String = TextReaderLayout.ReadToEnd()
 
                 ' Set layout
                 SandDockManager1.SetLayout(VerboseLayout)
 
                 ' close text reader object
-                TextReaderLayout.Close()
+                End Using
             End If
         Catch ex As Exception
             SandDockManager1.SetLayout(CType(layoutData, String))
@@ -109,8 +109,8 @@ Partial Public Class frmMelvazo
     End Sub
 
     Sub Save()
+        Dim DBConnection As OleDbConnection = Nothing
         Try
-            Dim DBConnection As OleDbConnection
             DBConnection = New OleDbConnection(strConn)
             DBConnection.Open()
 
@@ -210,6 +210,7 @@ Partial Public Class frmMelvazo
         Finally
             ' The Finally block runs after a failed save too, so the buttons reset and the history
             ' reloads either way.
+            If Not (DBConnection Is Nothing) Then DBConnection.Dispose()
             SetNewGameButtons()
             LoadDatabase()
         End Try
