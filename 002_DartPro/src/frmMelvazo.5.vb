@@ -14,6 +14,7 @@ Partial Public Class frmMelvazo
         Dim da As OleDbDataAdapter = Nothing
         Dim ds As DataSet
         Dim tb As DataTable
+        Dim bUpdating As Boolean = False
         Try
             cn = New OleDbConnection(strConn)
             cn.Open()
@@ -33,6 +34,7 @@ Partial Public Class frmMelvazo
             lvData.ListViewItemSorter = Nothing
 
             lvDouble.BeginUpdate()
+            bUpdating = True
             lvDouble.Items.Clear()
 
             For Each dr As DataRow In tb.Rows
@@ -92,6 +94,7 @@ Partial Public Class frmMelvazo
             lvData.Sort()
             lvData.EndUpdate()
             lvDouble.EndUpdate()
+            bUpdating = False
 
             ' Column layout is restored only after the sort, so the restore applies to the final
             ' item order.
@@ -105,6 +108,12 @@ Partial Public Class frmMelvazo
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
         Finally
+            If bUpdating Then
+                If lvMelvazoSorter Is Nothing Then lvMelvazoSorter = New MelvazoSorter
+                lvData.ListViewItemSorter = lvMelvazoSorter
+                lvData.EndUpdate()
+                lvDouble.EndUpdate()
+            End If
             ' Each object is checked because an exception may fire before it is created.
             If Not cn Is Nothing Then
                 cn.Close()
