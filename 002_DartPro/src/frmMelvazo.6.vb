@@ -317,7 +317,7 @@ Partial Public Class frmMelvazo
         btnCancel.Visible = True
         btnSubmit.Enabled = True
         ' Only the time of day is kept as the start of the game.
-        tmTime = CDate(Format(Now(), "h:m:s"))
+        tmTime = CDate(Format(Now(), "H:m:s"))
         Timer.Start()
         txtHit.Focus()
     End Sub

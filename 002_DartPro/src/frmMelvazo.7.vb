@@ -15,7 +15,7 @@ Partial Public Class frmMelvazo
     ''' </summary>
     Private Sub Timer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer.Tick
         Dim CurTime As DateTime
-        CurTime = Format(Now, "h:m:s")
+        CurTime = Format(Now, "H:m:s")
 
         txtDuration.Text = CurTime.Subtract(tmTime).ToString
     End Sub
@@ -52,6 +52,7 @@ Partial Public Class frmMelvazo
         frmDataAnalysis.cboSpan.Items.AddRange(lhe)
 
         frmDataAnalysis.ShowDialog(Me)
+        frmDataAnalysis.Dispose()
 
     End Sub
     Public Sub DrawGraph(ByVal BeginDate As DateTime, ByVal EndDate As DateTime, ByVal Type As String)
