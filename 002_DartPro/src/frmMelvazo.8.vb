@@ -388,7 +388,7 @@ Partial Public Class frmMelvazo
             'cnDelete will be different from what we use to populate the listviews
             'that is because we will need to requery it again. Now by calling it again,
             'we will get all the most current records
-            Dim cnDelete As New OleDbConnection(strConn)
+            Using cnDelete As New OleDbConnection(strConn)
             cnDelete.Open()
             Dim tblMelvazoTable As New DataTable("tblMelvazo")
             Dim dadMelvazoAdapter As New OleDbDataAdapter("SELECT * FROM tblMelvazo", cnDelete)
@@ -471,6 +471,7 @@ Partial Public Class frmMelvazo
             End Select
 
             Me.Refresh()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
