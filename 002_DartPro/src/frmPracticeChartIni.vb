@@ -29,6 +29,7 @@ Public Class frmPracticeChartIni
 
         ' Clearing drops any chosen span, so switching mode makes the player pick the basis again.
         cboSpan.Items.Clear()
+        btnOK.Enabled = False
 
         Select Case chkMPR.Checked
             Case Is = False
