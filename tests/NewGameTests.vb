@@ -150,9 +150,12 @@ Public Class NewGameTests
     <Fact>
     Public Sub TargetPracticeScoresMarksPerRoundOnThePickedNumber()
         ' frmTargetPracticeIni opens with the game: a click on the board above the bull picks 20.
+        ' A click 11.2 pixels from the board's centre lands on the bull.
+        Dim nearBull As String = Nothing
         WhenDialog(Sub(f)
                        Dim dlg As frmTargetPracticeIni = CType(f, frmTargetPracticeIni)
                        dlg.rbMPR.Checked = True
+                       nearBull = dlg.Unit(239, 234)
                        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dlg.picBull, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 229, 100, 0)})
                        dlg.btnOK.PerformClick()
                    End Sub)
@@ -162,6 +165,7 @@ Public Class NewGameTests
             Dim game As frmTargetPractice = CT.frmTargetPractice
             Pump()
             Assert.Equal("20 (MPR)", game.lblTarget.Text)
+            Assert.Equal("Bull", nearBull)
             Dim count As Integer = game.lvMPR.Items.Count
             For Each marks As Integer In New Integer() {3, 5}
                 game.nmHits.Text = marks.ToString : game.btnSubmit.PerformClick()

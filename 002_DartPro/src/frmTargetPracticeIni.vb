@@ -170,20 +170,20 @@ Public Class frmTargetPracticeIni
     End Sub
 
     Shadows Function Unit(ByVal x As Integer, ByVal y As Integer) As String
-        ' Distance from (230, 230), treated as the board centre, sorted into rings: 0-9 double
+        ' Distance from (229, 229), treated as the board centre, sorted into rings: 0-9 double
         ' bull, 10-17 single bull, 18-97 small number, 98-107 triple, 108-173 big number, 174-184
-        ' double. For example, a click at (330, 230) gives radius 100, which falls in the triple
+        ' double. For example, a click at (329, 229) gives radius 100, which falls in the triple
         ' ring.
-        Dim intRadius As Double : intRadius = Math.Sqrt(((x - 230) ^ 2) + ((y - 230) ^ 2))
+        Dim intRadius As Double : intRadius = Math.Sqrt(((x - 229) ^ 2) + ((y - 229) ^ 2))
 
         ' Besides returning the label text, each ring sets frmTargetPractice.SetDetails and
         ' strDetail. In MPR or whole-number mode every ring reports WholeNumber, so only divided
         ' percentage play tells the parts apart.
-        If intRadius >= 0 And intRadius <= 9 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Bull" : Return "Bull" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.SmallNumber : strDetail = "Double Bull" : Return "Double Bull"
-        If intRadius >= 10 And intRadius <= 17 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Bull" : Return "Bull" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.BigNumber : strDetail = "Single Bull" : Return "Single Bull"
-        If intRadius >= 18 And intRadius <= 97 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Number" : Return "Number" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.SmallNumber : strDetail = "Small Number" : Return "Small Number"
-        If intRadius >= 98 And intRadius <= 107 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Number" : Return "Number" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.Triple : strDetail = "Triple" : Return "Triple"
-        If intRadius >= 108 And intRadius <= 173 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Number" : Return "Number" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.BigNumber : strDetail = "Big Number" : Return "Big Number"
+        If intRadius >= 0 And intRadius < 10 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Bull" : Return "Bull" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.SmallNumber : strDetail = "Double Bull" : Return "Double Bull"
+        If intRadius >= 10 And intRadius < 18 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Bull" : Return "Bull" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.BigNumber : strDetail = "Single Bull" : Return "Single Bull"
+        If intRadius >= 18 And intRadius < 98 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Number" : Return "Number" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.SmallNumber : strDetail = "Small Number" : Return "Small Number"
+        If intRadius >= 98 And intRadius < 108 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Number" : Return "Number" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.Triple : strDetail = "Triple" : Return "Triple"
+        If intRadius >= 108 And intRadius < 174 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Number" : Return "Number" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.BigNumber : strDetail = "Big Number" : Return "Big Number"
         If intRadius >= 174 And intRadius <= 184 Then If rbMPR.Checked = True Or chkWhole.Checked = True Then frmTargetPractice.SetDetails = frmTargetPractice.Division.WholeNumber : strDetail = "Number" : Return "Number" Else frmTargetPractice.SetDetails = frmTargetPractice.Division.Dubbel : strDetail = "Double" : Return "Double"
         Return ""
     End Function
