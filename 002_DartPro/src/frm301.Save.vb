@@ -184,23 +184,23 @@ Partial Public Class frm301
         lvhDatabase.SubItems.Add(myrow(25))
         lvhDatabase.SubItems.Add(myrow(26))
 
-        'FOR NOTES
+        'FOR ID
         DsDartPro1.Clear()
-        ' The table is reloaded so the notes in column 27 can be read back, since the new row
-        ' never set them.
+        ' The table is reloaded so the ID in column 27 can be read back, since the new row never
+        ' set it.
         Me.OleDbDataAdapter1.Fill(Me.DsDartPro1)
         ' This local i hides the field i, so the loop leaves the field alone. Me.i is reset below.
         Dim i As Integer
-        Dim strNotes As String
+        Dim strID As String
         ' The search runs from the last row backward and stops at the first row whose date and
         ' time match.
         For i = DsDartPro1.Tables("301").Rows.Count - 1 To 0 Step -1
             If DsDartPro1.Tables("301").Rows(i)(0).ToString = Today And DsDartPro1.Tables("301").Rows(i)(1).ToString = txtTime.Text Then
-                strNotes = DsDartPro1.Tables("301").Rows(i)(27).ToString
+                strID = DsDartPro1.Tables("301").Rows(i)(27).ToString
                 Exit For
             End If
         Next
-        lvhDatabase.SubItems.Add(strNotes)
+        lvhDatabase.SubItems.Add(strID)
         lvDatabase.Items.Add(lvhDatabase)
 
         lvDatabase.ListViewItemSorter = lvDataBaseSorter
@@ -209,7 +209,7 @@ Partial Public Class frm301
         Dim intOrderValue As Integer = ini.ReadInteger("301", "DataBaseSortOrder", 2)
         lvDataBaseSorter.SortColumn = intItemValue
         lvDataBaseSorter.Order = intOrderValue
-        ' A saved column of 0 is sorted on index 28 instead, which is the notes sub-item added
+        ' A saved column of 0 is sorted on index 28 instead, which is the ID sub-item added
         ' above. Other columns are used as stored.
         If intItemValue = 0 Then
             lvDataBaseSorter.SortColumn = 28

@@ -9,7 +9,7 @@ Partial Public Class frm501
     ''' <summary>
     ''' Saves a finished game as one row: date, time, 3-dart and 1-dart averages, up to 20 turn
     ''' scores and the 100, 140 and 180 counts. It then adds the game to the history list with its
-    ''' notes, re-sorts the list and resets the form.
+    ''' ID, re-sorts the list and resets the form.
     ''' </summary>
     Public Sub Save()
         Dim intColumn As Integer
@@ -18,7 +18,7 @@ Partial Public Class frm501
         intRowCount = lstScore.Items.Count 'To get the row count for the amount of numbers in lstScore listbox
 
         Dim drDataRow As DataRow = DsDartPro1.Main.NewRow 'Creates a new row within dataset
-        ' The date is stored as yyyy-MM-dd text, including the trailing space. The notes lookup
+        ' The date is stored as yyyy-MM-dd text, including the trailing space. The ID lookup
         ' below reads it back with CDate and compares it with Today.
         drDataRow(0) = Format(Today, "yyyy-MM-dd ")
         drDataRow(1) = txtTime.Text
@@ -154,22 +154,22 @@ Partial Public Class frm501
         ListViewItem.SubItems.Add(drDataRow(24))
         ListViewItem.SubItems.Add(drDataRow(25))
         ListViewItem.SubItems.Add(drDataRow(26))
-        ' The dataset is reloaded so the notes column can be read back for the game just saved. It
+        ' The dataset is reloaded so the ID column can be read back for the game just saved. It
         ' is cleared first so Fill does not add to the rows already loaded.
         DsDartPro1.Clear()
         OleDbDataAdapter1.Fill(DsDartPro1)
-        Dim intNotesCount As Integer
-        Dim strNotes As String
+        Dim intIDCount As Integer
+        Dim strID As String
         ' This searches from the last row back and stops at the first row whose date is today and
-        ' whose time equals txtTime, so the newest match wins. If nothing matches, strNotes stays
+        ' whose time equals txtTime, so the newest match wins. If nothing matches, strID stays
         ' Nothing.
-        For intNotesCount = DsDartPro1.Tables("Main").Rows.Count - 1 To 0 Step -1
-            If CDate(DsDartPro1.Tables("Main").Rows(intNotesCount).Item(0).ToString) = Today And DsDartPro1.Tables("Main").Rows(intNotesCount).Item(1).ToString = txtTime.Text Then
-                strNotes = DsDartPro1.Tables("Main").Rows(intNotesCount).Item(27).ToString
+        For intIDCount = DsDartPro1.Tables("Main").Rows.Count - 1 To 0 Step -1
+            If CDate(DsDartPro1.Tables("Main").Rows(intIDCount).Item(0).ToString) = Today And DsDartPro1.Tables("Main").Rows(intIDCount).Item(1).ToString = txtTime.Text Then
+                strID = DsDartPro1.Tables("Main").Rows(intIDCount).Item(27).ToString
                 Exit For
             End If
         Next
-        ListViewItem.SubItems.Add(strNotes)
+        ListViewItem.SubItems.Add(strID)
         lvDatabase.Items.Add(ListViewItem)
 
 
