@@ -66,9 +66,8 @@ Partial Public Class frmCricketPlayers
     End Sub
 
     Private Sub frmCricketPlayers_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
-        Dim g As Graphics = e.Graphics
         Using brush As New LinearGradientBrush(Me.ClientRectangle, Color.FromArgb(251, 251, 253), Color.FromArgb(248, 247, 244), LinearGradientMode.Vertical)
-            g.FillRectangle(brush, Me.ClientRectangle)
+            e.Graphics.FillRectangle(brush, Me.ClientRectangle)
         End Using
     End Sub
 

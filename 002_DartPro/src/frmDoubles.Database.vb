@@ -54,7 +54,6 @@ Partial Public Class frmDoubles
                 Using tr As System.IO.TextReader = New System.IO.StreamReader(strAppPath & "\Data\VDockRTWDoubles.xml")
                     Dim serializedLayout As String = tr.ReadToEnd()
                     SandDockManager1.SetLayout(serializedLayout)
-                    tr.Close()
                 End Using
             Else
                 dcDataBase.LayoutSystem.Collapsed = True
