@@ -204,9 +204,10 @@ Partial Public Class frm301
         lvDatabase.Items.Add(lvhDatabase)
 
         lvDatabase.ListViewItemSorter = lvDataBaseSorter
-        ' The saved column defaults to 0 and the saved order to 2 when the ini file has no value.
+        ' The saved column defaults to 0 and the saved order to descending when the ini file has
+        ' no value.
         Dim intItemValue As Integer = ini.ReadInteger("301", "DataBaseColumn", 0)
-        Dim intOrderValue As Integer = ini.ReadInteger("301", "DataBaseSortOrder", 2)
+        Dim intOrderValue As Integer = ini.ReadInteger("301", "DataBaseSortOrder", SortOrder.Descending)
         lvDataBaseSorter.SortColumn = intItemValue
         lvDataBaseSorter.Order = intOrderValue
         ' A saved column of 0 is sorted on index 28 instead, which is the ID sub-item added

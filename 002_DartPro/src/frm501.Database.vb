@@ -92,7 +92,7 @@ Partial Public Class frm501
         lvDatabase.ListViewItemSorter = lvDataBaseSorter
 
         _col = Me.ini.ReadInteger("501", "DataBaseColumn", 0)
-        _rij = Me.ini.ReadInteger("501", "DataBaseSortOrder", 2)
+        _rij = Me.ini.ReadInteger("501", "DataBaseSortOrder", SortOrder.Descending)
         lvDataBaseSorter.SortColumn = _col
         lvDataBaseSorter.Order = _rij
 
@@ -140,7 +140,7 @@ Partial Public Class frm501
         Dim col As Integer = ini.ReadInteger("501", "MonthlyAvgColumn", 0)
         ' The key is read under this exact spelling in both load routines, so any code saving it
         ' must use the same spelling.
-        Dim rij As Integer = ini.ReadInteger("501", "MontlyAvgOrder", 2)
+        Dim rij As Integer = ini.ReadInteger("501", "MontlyAvgOrder", SortOrder.Descending)
         lvMonthlyAverageSorter.SortColumn = col
         lvMonthlyAverageSorter.Order = rij
         lvMonthly.Sort()
@@ -208,7 +208,7 @@ Partial Public Class frm501
         Next
         lvMonthly.ListViewItemSorter = lvMonthlyAverageSorter
         Dim col As Integer = ini.ReadInteger("501", "MonthlyAvgColumn", 0)
-        Dim rij As Integer = ini.ReadInteger("501", "MontlyAvgOrder", 2)
+        Dim rij As Integer = ini.ReadInteger("501", "MontlyAvgOrder", SortOrder.Descending)
         lvMonthlyAverageSorter.SortColumn = col
         lvMonthlyAverageSorter.Order = rij
         lvMonthly.Sort()

@@ -466,10 +466,10 @@ Partial Public Class frmCricketL
         End If
         lvDataBaseSorter = New LCricketSorter
         lvDatabase.ListViewItemSorter = lvDataBaseSorter
-        ' These keys are the ones ColumnClick writes. The defaults are column 0 and order 2, which
-        ' is SortOrder.Descending.
+        ' These keys are the ones ColumnClick writes. The defaults are column 0 and descending
+        ' order.
         intColumn = ini.ReadInteger("1on1", "DataBaseColumn", 0)
-        intOrder = ini.ReadInteger("1on1", "DataBaseSortOrder", 2)
+        intOrder = ini.ReadInteger("1on1", "DataBaseSortOrder", SortOrder.Descending)
         lvDataBaseSorter.SortColumn = intColumn
         lvDataBaseSorter.Order = CType(intOrder, SortOrder)
         lvDatabase.Sort()

@@ -167,8 +167,8 @@ Public Sub LoadDataBases()
 
     ' use ini file to store listview column sort information
     Dim t As Integer = ini.ReadInteger("LCricket", "DataBaseColumn", 0)
-    ' With no stored setting, the list sorts on column 0 with order 2.
-    Dim i As Integer = ini.ReadInteger("LCricket", "DataBaseSortOrder", 2)
+    ' With no stored setting, the list sorts on column 0, descending.
+    Dim i As Integer = ini.ReadInteger("LCricket", "DataBaseSortOrder", SortOrder.Descending)
     lvDataBaseSorter.SortColumn = t
     lvDataBaseSorter.Order = i
 

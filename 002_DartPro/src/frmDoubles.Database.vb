@@ -148,7 +148,7 @@ Partial Public Class frmDoubles
 
                 lvDataBase.ListViewItemSorter = lvDataBaseSorter
                 intDirection = ini.ReadInteger("Round The Board", "DataBaseColumn", 0)
-                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "DataBaseSortOrder", 2)
+                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "DataBaseSortOrder", SortOrder.Descending)
                 lvDataBaseSorter.SortColumn = intDirection
                 lvDataBaseSorter.Order = intSortOrder
                 lvDataBase.Sort()
@@ -180,7 +180,7 @@ Partial Public Class frmDoubles
                 Next
                 lvDataBase.ListViewItemSorter = lvDataBaseSorter
                 intDirection = ini.ReadInteger("Round The Board", "DataBaseColumn", 0)
-                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "DataBaseSortOrder", 2)
+                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "DataBaseSortOrder", SortOrder.Descending)
                 lvDataBaseSorter.SortColumn = intDirection
                 lvDataBaseSorter.Order = intSortOrder
                 lvDataBase.Sort()
@@ -210,7 +210,7 @@ Partial Public Class frmDoubles
                 Next
                 lvDataBase.ListViewItemSorter = lvDataBaseSorter
                 intDirection = ini.ReadInteger("Round The Board", "DataBaseColumn", 0)
-                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "DataBaseSortOrder", 2)
+                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "DataBaseSortOrder", SortOrder.Descending)
                 lvDataBaseSorter.SortColumn = intDirection
                 lvDataBaseSorter.Order = intSortOrder
                 lvDataBase.Sort()
@@ -244,7 +244,7 @@ Partial Public Class frmDoubles
                 lvMonthSorter = New MonthColumnSorter()
                 lvMonthly.ListViewItemSorter = lvMonthSorter
                 intDirection = ini.ReadInteger("Round The Board", "MonthColumn", 0)
-                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", 2)
+                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", SortOrder.Descending)
                 lvMonthSorter.SortColumn = intDirection
                 lvMonthSorter.Order = intSortOrder
                 lvMonthly.Sort()
@@ -269,7 +269,7 @@ Partial Public Class frmDoubles
                 lvMonthSorter = New MonthColumnSorter()
                 lvMonthly.ListViewItemSorter = lvMonthSorter
                 intDirection = ini.ReadInteger("Round The Board", "MonthColumn", 0)
-                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", 2)
+                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", SortOrder.Descending)
                 lvMonthSorter.SortColumn = intDirection
                 lvMonthSorter.Order = intSortOrder
                 lvMonthly.Sort()
@@ -294,7 +294,7 @@ Partial Public Class frmDoubles
                 lvMonthSorter = New MonthColumnSorter()
                 lvMonthly.ListViewItemSorter = lvMonthSorter
                 intDirection = ini.ReadInteger("Round The Board", "MonthColumn", 0)
-                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", 2)
+                Dim intSortOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", SortOrder.Descending)
                 lvMonthSorter.SortColumn = intDirection
                 lvMonthSorter.Order = intSortOrder
                 lvMonthly.Sort()

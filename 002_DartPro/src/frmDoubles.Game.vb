@@ -109,7 +109,7 @@ Partial Public Class frmDoubles
         lvMonthly.ListViewItemSorter = lvMonthSorter
         Dim VerIntCol As Integer = ini.ReadInteger("Round The Board", "MonthColumn", 0)
         ' The default of 2 casts to SortOrder.Descending (0 is None, 1 is Ascending).
-        Dim SortIntOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", 2)
+        Dim SortIntOrder As Integer = ini.ReadInteger("Round The Board", "MonthSortOrder", SortOrder.Descending)
         lvMonthSorter.SortColumn = VerIntCol
         lvMonthSorter.Order = CType(SortIntOrder, SortOrder)
         lvMonthly.Sort()

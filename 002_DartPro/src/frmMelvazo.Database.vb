@@ -84,10 +84,9 @@ Partial Public Class frmMelvazo
             lvMelvazoSorter = New MelvazoSorter
             Me.lvData.ListViewItemSorter = lvMelvazoSorter
 
-            ' Restores the user's saved sort. A missing key falls back to column 0 with order 2,
-            ' which casts to SortOrder.Descending.
+            ' Restores the user's saved sort. A missing key falls back to column 0, descending.
             Dim iColumn As Integer = ini.ReadInteger("Melvazo", "MelvazoDataBaseColumn", 0)
-            Dim iOrder As Integer = ini.ReadInteger("Melvazo", "MelvazoDataBaseSortOrder", 2)
+            Dim iOrder As Integer = ini.ReadInteger("Melvazo", "MelvazoDataBaseSortOrder", SortOrder.Descending)
             lvMelvazoSorter.SortColumn = iColumn
             lvMelvazoSorter.Order = CType(iOrder, SortOrder)
 
@@ -166,7 +165,7 @@ Partial Public Class frmMelvazo
             lvMelvazoMonthSorter = New MelvazoMonthSorter
             Me.lvMonthly.ListViewItemSorter = lvMelvazoMonthSorter
             Dim iColumn As Integer = ini.ReadInteger("Melvazo", "MelvazoMonthColumn", 0)
-            Dim iOrder As Integer = ini.ReadInteger("Melvazo", "MelvazoMonthSortOrder", 2)
+            Dim iOrder As Integer = ini.ReadInteger("Melvazo", "MelvazoMonthSortOrder", SortOrder.Descending)
             lvMelvazoMonthSorter.SortColumn = iColumn
             lvMelvazoMonthSorter.Order = CType(iOrder, SortOrder)
 

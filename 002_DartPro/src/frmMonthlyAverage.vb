@@ -22,11 +22,11 @@ Public Class frmMonthlyAverage
 
     Private Sub frmMonthlyAverage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim iColToSort As Integer = ini.ReadInteger("MonthlyAverage", "DataBaseColumn", 0)
-        Dim iSortOrder As Integer = ini.ReadInteger("MonthlyAverage", "DataBaseSortOrder", 2)
+        Dim iSortOrder As Integer = ini.ReadInteger("MonthlyAverage", "DataBaseSortOrder", SortOrder.Descending)
 
         Me.lvMonthlyAverageSorter.SortColumn = iColToSort
-        ' SortOrder is stored as its integer value (1 Ascending, 2 Descending), so the default of
-        ' 2 opens the list newest month first.
+        ' SortOrder is stored as its integer value (1 Ascending, 2 Descending), so the default,
+        ' descending, opens the list newest month first.
         Me.lvMonthlyAverageSorter.Order = CType(iSortOrder, System.Windows.Forms.SortOrder)
         Me.lvMonthlyAverage.Sort()
         ' Must use the same file as SaveColumnData in Closing, or the layout is not carried over.
