@@ -174,11 +174,11 @@ Partial Public Class frm501
         ' finishes.
         Dim ObjectComparer As New ArrayComparer(1, 1)
         ObjectComparer.OrderOfSort = SortOrder.Descending
-        Array.Sort(strArray, ObjectComparer)
+        Array.Sort(strArray, 0, intCount, ObjectComparer)
 
-        ' With eleven or more games only the first ten are listed. With ten or fewer all are
-        ' listed, and zero games adds nothing.
-        If (intGameCount - 1) > 9 Then
+        ' With eleven or more finishes only the first ten are listed. With ten or fewer all are
+        ' listed, and none adds nothing.
+        If (intCount - 1) > 9 Then
             For i = 0 To 9
                 Dim FinishArray As String() = CType(strArray.GetValue(i), String())
                 Dim lvlFinishItem As New ListViewItem(FinishArray(0))
@@ -186,9 +186,9 @@ Partial Public Class frm501
                 CT.frmAnalysis.lvFinishes.Items.Add(lvlFinishItem)
             Next
         Else
-            If intGameCount = 0 Then
+            If intCount = 0 Then
             Else
-                For i = 0 To (intGameCount - 1)
+                For i = 0 To (intCount - 1)
                     Dim FinishArray As String() = CType(strArray.GetValue(i), String())
                     Dim lvlFinishItem As New ListViewItem(FinishArray(0))
                     lvlFinishItem.SubItems.Add(FinishArray(1))
@@ -202,8 +202,8 @@ Partial Public Class frm501
         intFinishCount = 0
         Dim strFinishNumber As String()
         Dim intFinish As Int32
-        ' Average finish over every slot. Example: finishes 40, 100 and 61 give 201 / 3 = 67.00.
-        For intFinish = 0 To strArray.GetUpperBound(0)
+        ' Average over the filled slots. Example: finishes 40, 100 and 61 give 201 / 3 = 67.00.
+        For intFinish = 0 To intCount - 1
             strFinishNumber = CType(strArray.GetValue(intFinish), String())
             intTotalFinishes = intTotalFinishes + Int32.Parse(strFinishNumber(1))
             intFinishCount = intFinishCount + 1
@@ -305,15 +305,15 @@ Partial Public Class frm501
 
 #Region " Column Order Retrieve"
     ''' <summary>
-    ''' This handler and cmColumnOrder_Activate both handle cmColumnOrder.Activate, so both files
-    ''' are applied on one click.
+    ''' This handler and cmColumnOrder_Activate both handle cmColumnOrder.Activate, and both apply
+    ''' the 501 layout.
     ''' </summary>
     Private Sub cmColumnOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmColumnOrder.Activate
         RestoreColumnData(lvDatabase, strAppPath & "\Data\Res501DataBase.config")
     End Sub
 
     Private Sub cmColumnOrder_Activate(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmColumnOrder.Activate
-        RestoreColumnData(lvDatabase, strAppPath & "\Data\Res301DataBase.config")
+        RestoreColumnData(lvDatabase, strAppPath & "\Data\Res501DataBase.config")
     End Sub
 #End Region
 
