@@ -19,13 +19,14 @@ Partial Public Class frmMelvazo
 #Region " Chart Special "
 
     Public Sub Statistics()
+        Dim conn As OleDbConnection = Nothing
         Try
-            Dim conn As New OleDbConnection(strConn)
+            conn = New OleDbConnection(strConn)
             Conn.Open()
             Dim dtGetData As New DataTable("qMelvazo")
             ' A zero-row result exits here before lvDoubleMonth is cleared, so the list keeps
             ' whatever it showed before.
-            Dim objDataAdapter As New OleDbDataAdapter("SELECT * FROM qMelvazo ORDER BY 'Datum By Month'", conn)
+            Dim objDataAdapter As New OleDbDataAdapter("SELECT * FROM qMelvazo ORDER BY [Datum By Month]", conn)
             Dim oBuild As New OleDbCommandBuilder(objDataAdapter)
             objDataAdapter.Fill(dtGetData)
             Dim dtsMelvazo As New DataSet
@@ -206,6 +207,11 @@ Partial Public Class frmMelvazo
             ' may stop part way through the months.
             lvDoubleMonth.EndUpdate()
         Catch ex As Exception
+        Finally
+            If Not conn Is Nothing Then
+                conn.Close()
+                conn.Dispose()
+            End If
         End Try
     End Sub
 
